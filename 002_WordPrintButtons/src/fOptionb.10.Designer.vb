@@ -1,0 +1,52 @@
+Partial Class fOptionb
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Public WithEvents lblwordvers As System.Windows.Forms.Label
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents OutBar1 As sevSoft.OutBar
+    Friend WithEvents OutBar2 As sevSoft.OutBar
+    Friend WithEvents pnl_printer As System.Windows.Forms.Panel
+    Friend WithEvents lstListPrinter1 As  DalleRa.QualaRio.ComboBoxes.PrinterCombobox
+    Friend WithEvents lstListFirstPageTray2 As  DalleRa.QualaRio.ComboBoxes.PrinterTrayCombobox
+    Friend WithEvents lstListOtherPageTray3 As  DalleRa.QualaRio.ComboBoxes.PrinterTrayCombobox
+    Friend WithEvents lstpages As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents ImageList_jrlists As System.Windows.Forms.ImageList
+    Friend WithEvents cbxImage As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents lstListPrintopt5 As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents pnl_anzeige As System.Windows.Forms.Panel
+    Friend WithEvents lblAnzKop As System.Windows.Forms.Label
+    Friend WithEvents txtAnzKop As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_drucken As System.Windows.Forms.Label
+    Friend WithEvents pnl_dokument As System.Windows.Forms.Panel
+    Friend WithEvents txtPrPages As System.Windows.Forms.TextBox
+    Friend WithEvents lblPrPages As System.Windows.Forms.Label
+    Friend WithEvents lblsplitDok As System.Windows.Forms.Label
+    Friend WithEvents txtsplitDok As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chksort As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents lstKonzeptdr As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents lstNaeButton As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents txtStamp As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents pnl_settings As System.Windows.Forms.Panel
+    Friend WithEvents lbl_gensett As System.Windows.Forms.Label
+    Friend WithEvents pnl_logtxt As System.Windows.Forms.Panel
+    Friend WithEvents lbl_errorlog As System.Windows.Forms.Label
+    Friend WithEvents chk_errlog As System.Windows.Forms.CheckBox
+    Friend WithEvents cbo_langsett As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_toolbarart As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_protdoc As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents lbl_video As System.Windows.Forms.Label
+    Friend WithEvents lbl_reginfo As System.Windows.Forms.Label
+    Friend WithEvents cbo_reg As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_access As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_videotut As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents Button1 as System.Windows.Forms.Button
+    Friend WithEvents txtCaption As DalleRa.QualaRio.TextBoxes.TextBox
+    Friend WithEvents txtTooltip As DalleRa.QualaRio.TextBoxes.TextBox
+    Friend WithEvents txtMessage As DalleRa.QualaRio.TextBoxes.TextBox
+    Friend WithEvents pnl_buttons As System.Windows.Forms.Panel
+    Friend WithEvents cbo_aufgaben As DalleRa.QualaRio.ComboBoxes.Combobox
+End Class

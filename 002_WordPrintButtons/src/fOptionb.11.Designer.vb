@@ -1,0 +1,50 @@
+Partial Class fOptionb
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lb_buttons As DalleRa.QualaRio.ListBoxes.Listbox
+    Friend WithEvents cb_advopt As DalleRa.QualaRio.ComboBoxes.Combobox
+    Public WithEvents btn_customerhelp As System.Windows.Forms.Button
+    Friend WithEvents cbo_befticket As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_aftticket As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_hochform As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_duplex As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_color As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_heften As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents lbl_prt As System.Windows.Forms.Label
+    Friend WithEvents lbl_prtsett As System.Windows.Forms.Label
+    Friend WithEvents lbl_printersett As System.Windows.Forms.Label
+    Friend WithEvents lbl_adv As System.Windows.Forms.Label
+    Friend WithEvents lbl_aktion As System.Windows.Forms.Label
+    Friend WithEvents lbl_anztoolbar As System.Windows.Forms.Label
+    Friend WithEvents lbl_tray As System.Windows.Forms.Label
+    Friend WithEvents pnl_pdf As System.Windows.Forms.Panel
+    Friend WithEvents lbl_saveas As System.Windows.Forms.Label
+    Friend WithEvents cbo_filetype As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_fname3 As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_fname2 As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_fname1 As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents txt_path As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents cbo_wordsaveopt As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents cbo_dfxpsopt As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents lstpagespdf As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents nupd_to As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nupd_from As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_pdfto As System.Windows.Forms.Label
+    Friend WithEvents lbl_pdffrom As System.Windows.Forms.Label
+    Friend WithEvents cbo_wasver As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents lbl_opt As System.Windows.Forms.Label
+    Friend WithEvents lbl_saveunt As System.Windows.Forms.Label
+    Friend WithEvents lbl_bereich As System.Windows.Forms.Label
+    Public WithEvents cmd_help As System.Windows.Forms.Button
+    Friend WithEvents cbo_saveas As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents lbl_saveasn As System.Windows.Forms.Label
+    Friend WithEvents pnl_stamps As System.Windows.Forms.Panel
+    Friend WithEvents lbl_stamptype As System.Windows.Forms.Label
+    Friend WithEvents cbo_stamptype As DalleRa.QualaRio.ComboBoxes.Combobox
+    Friend WithEvents pnl_stamp_ownpic As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents txt_stampname As DalleRa.QualaRio.TextBoxes.TextBox
+    Friend WithEvents pnl_stampsausw As System.Windows.Forms.Panel
+End Class
