@@ -75,6 +75,8 @@ Partial Public Class Combobox
     ''' </summary>
     Private Sub PopupClosing(ByVal break As Boolean, ByVal doraiseevent As Boolean, ByVal dofocus As Boolean)
         Try
+            ' The popup closes, so the next click on the box opens it again.
+            lastclickactopen = False
             If break Then
                 Me.Refresh()
                 Me.Focus()
@@ -119,8 +121,9 @@ Partial Public Class Combobox
 
     Private Sub Combobox_LostFocus(sender As Object, e As System.EventArgs) Handles MyBase.LostFocus
         ' Opening the popup moves focus into it, so without this check the box losing focus would
-        ' hide the popup it just opened.
-        If Not PopupList.Focused Then
+        ' hide the popup it just opened. Mono raises LostFocus before the popup counts as Focused,
+        ' so the popup being shown is checked as well.
+        If Not PopupList.Focused And Not PopupList.Visible Then
 
             PopupList.Visible = False
             Mousein = False

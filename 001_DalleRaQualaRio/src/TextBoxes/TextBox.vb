@@ -83,8 +83,9 @@ Public Class TextBox
         End Set
         Get
             ' Reading Text has side effects. If the edit box is open it is closed, its text is
-            ' committed, TextChanged is raised and focus returns to the list.
-            If mybox.Visible = True Then
+            ' committed, TextChanged is raised and focus returns to the list. Not so while Mono
+            ' builds CreateParams (TextBox.2.vb), which it does on every paint.
+            If mybox.Visible = True And Not readingcreateparams Then
                 _handlepopupbox(False)
             End If
             myData = CType(Items.Item(0), MyListItems)
@@ -315,10 +316,11 @@ Public Class TextBox
         e.Handled = False
     End Sub
     ''' <summary>
-    ''' Leaving the edit box commits its text through the toggle.
+    ''' Leaving the edit box commits its text through the toggle. Mono raises LostFocus only after
+    ''' the box is hidden, where the toggle would open it again.
     ''' </summary>
     Private Sub mybox_LostFocus(sender As Object, e As EventArgs) Handles mybox.LostFocus
-        handlepopupbox(False)
+        If mybox.Visible Then handlepopupbox(False)
     End Sub
 
 End Class

@@ -1,0 +1,36 @@
+' A plain stand-in for the Windows print system (System.Printing.Interop), written from the project's
+' calls. The "device mode" is the ticket's XML as bytes, so a ticket converted both ways comes back
+' with the same settings.
+
+Namespace Interop
+
+    Public Enum BaseDevModeType
+        UserDefault = 0
+        PrinterDefault = 1
+    End Enum
+
+    Public Class PrintTicketConverter
+        Private ReadOnly _deviceName As String
+
+        Public Sub New(deviceName As String, clientPrintSchemaVersion As Integer)
+            _deviceName = deviceName
+        End Sub
+
+        ''' <summary>
+        ''' Without a ticket the user's (UserDefault) or the printer's default ticket of the queue
+        ''' is converted.
+        ''' </summary>
+        Public Function ConvertPrintTicketToDevMode(printTicket As PrintTicket, baseType As BaseDevModeType) As Byte()
+            If printTicket Is Nothing Then
+                Dim queue As PrintQueue = New LocalPrintServer().GetPrintQueue(_deviceName)
+                printTicket = If(baseType = BaseDevModeType.UserDefault, queue.UserPrintTicket, New PrintTicket())
+            End If
+            Return printTicket.GetXmlStream().ToArray()
+        End Function
+
+        Public Function ConvertDevModeToPrintTicket(devMode As Byte()) As PrintTicket
+            Return New PrintTicket(New IO.MemoryStream(devMode))
+        End Function
+    End Class
+
+End Namespace

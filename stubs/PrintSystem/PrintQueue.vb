@@ -1,0 +1,202 @@
+' A plain stand-in for the Windows print system (System.Printing), written from the project's calls.
+' The queues are the printers that System.Drawing.Printing reads (under Mono: the CUPS queues).
+
+Imports System.Collections.Generic
+Imports System.Collections.ObjectModel
+Imports System.Drawing.Printing
+
+Public Class PrintServer
+    Public Property Name As String = ""
+End Class
+
+Public Class PrintPort
+    Public Property Name As String = ""
+End Class
+
+Public Class PrintDriver
+    Public Property Name As String = ""
+End Class
+
+Public Class LocalPrintServer
+    Inherits PrintServer
+
+    Public Sub New()
+        Name = Environment.MachineName
+    End Sub
+
+    ''' <summary>
+    ''' Throws for a name that is no installed printer, as the Windows print system does.
+    ''' </summary>
+    Public Function GetPrintQueue(printQueueName As String) As PrintQueue
+        For Each p As String In PrinterSettings.InstalledPrinters
+            If String.Equals(p, printQueueName, StringComparison.OrdinalIgnoreCase) Then Return New PrintQueue(Me, p)
+        Next
+        Throw New InvalidOperationException("An exception occurred while creating the PrintQueue object. Target queue '" & printQueueName & "' doesn't exist.")
+    End Function
+
+    Public Function GetPrintQueues() As PrintQueueCollection
+        Return GetPrintQueues({EnumeratedPrintQueueTypes.Local})
+    End Function
+
+    ''' <summary>
+    ''' All installed printers are queues of this machine; there are no per-user network
+    ''' connections, so Connections alone gives an empty collection.
+    ''' </summary>
+    Public Function GetPrintQueues(enumerationFlag As EnumeratedPrintQueueTypes()) As PrintQueueCollection
+        Dim flags As EnumeratedPrintQueueTypes = 0
+        For Each f As EnumeratedPrintQueueTypes In enumerationFlag
+            flags = flags Or f
+        Next
+        Dim list As New List(Of PrintQueue)
+        If flags = 0 OrElse (flags And Not EnumeratedPrintQueueTypes.Connections) <> 0 Then
+            For Each p As String In PrinterSettings.InstalledPrinters
+                list.Add(New PrintQueue(Me, p))
+            Next
+        End If
+        Return New PrintQueueCollection(list)
+    End Function
+End Class
+
+Public Class PrintQueueCollection
+    Implements IEnumerable(Of PrintQueue)
+
+    Private ReadOnly _queues As List(Of PrintQueue)
+
+    Friend Sub New(queues As List(Of PrintQueue))
+        _queues = queues
+    End Sub
+
+    Public Function GetEnumerator() As IEnumerator(Of PrintQueue) Implements IEnumerable(Of PrintQueue).GetEnumerator
+        Return _queues.GetEnumerator()
+    End Function
+
+    Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+        Return _queues.GetEnumerator()
+    End Function
+End Class
+
+Public Class PrintQueue
+    ''' <summary>
+    ''' The ticket set on a queue stays with the queue name for the life of the process.
+    ''' </summary>
+    Private Shared ReadOnly _userTickets As New Dictionary(Of String, PrintTicket)(StringComparer.OrdinalIgnoreCase)
+
+    Private ReadOnly _settings As PrinterSettings
+
+    Friend Sub New(server As PrintServer, queueName As String)
+        _settings = New PrinterSettings()
+        _settings.PrinterName = queueName
+        FullName = queueName
+        Name = queueName
+        HostingPrintServer = server
+        QueuePort = New PrintPort()
+        QueueDriver = New PrintDriver()
+        ' An unusable queue is reported as being in error and offline.
+        IsInError = Not _settings.IsValid
+        IsOffline = Not _settings.IsValid
+    End Sub
+
+    Public ReadOnly Property FullName As String
+    Public ReadOnly Property Name As String
+    Public ReadOnly Property HostingPrintServer As PrintServer
+    Public ReadOnly Property QueuePort As PrintPort
+    Public ReadOnly Property QueueDriver As PrintDriver
+    Public ReadOnly Property Location As String = ""
+    Public ReadOnly Property ClientPrintSchemaVersion As Integer = 1
+
+    Public ReadOnly Property HasPaperProblem As Boolean
+    Public ReadOnly Property IsDoorOpened As Boolean
+    Public ReadOnly Property IsInError As Boolean
+    Public ReadOnly Property IsInitializing As Boolean
+    Public ReadOnly Property IsIOActive As Boolean
+    Public ReadOnly Property IsManualFeedRequired As Boolean
+    Public ReadOnly Property IsOffline As Boolean
+    Public ReadOnly Property IsOutOfPaper As Boolean
+    Public ReadOnly Property IsPaperJammed As Boolean
+    Public ReadOnly Property IsPaused As Boolean
+    Public ReadOnly Property IsPendingDeletion As Boolean
+    Public ReadOnly Property IsPowerSaveOn As Boolean
+    Public ReadOnly Property IsPrinting As Boolean
+    Public ReadOnly Property IsProcessing As Boolean
+    Public ReadOnly Property IsPublished As Boolean
+    Public ReadOnly Property IsServerUnknown As Boolean
+    Public ReadOnly Property IsShared As Boolean
+    Public ReadOnly Property IsTonerLow As Boolean
+    Public ReadOnly Property IsWaiting As Boolean
+    Public ReadOnly Property IsWarmingUp As Boolean
+    Public ReadOnly Property PrintingIsCancelled As Boolean
+
+    ''' <summary>
+    ''' Until a ticket is set, the queue's ticket is a new one with the queue's defaults.
+    ''' </summary>
+    Public Property UserPrintTicket As PrintTicket
+        Get
+            SyncLock _userTickets
+                Dim t As PrintTicket = Nothing
+                If Not _userTickets.TryGetValue(FullName, t) Then
+                    t = New PrintTicket()
+                    t.PageOrientation = If(_settings.DefaultPageSettings.Landscape, PageOrientation.Landscape, PageOrientation.Portrait)
+                    t.OutputColor = If(_settings.SupportsColor, OutputColor.Color, OutputColor.Monochrome)
+                    t.Duplexing = If(_settings.CanDuplex AndAlso _settings.Duplex <> Duplex.Simplex, Duplexing.TwoSidedLongEdge, Duplexing.OneSided)
+                    _userTickets(FullName) = t
+                End If
+                Return t
+            End SyncLock
+        End Get
+        Set(value As PrintTicket)
+            SyncLock _userTickets
+                _userTickets(FullName) = value
+            End SyncLock
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The paper sizes of the queue, in 1/96 inch.
+    ''' </summary>
+    Public Function GetPrintCapabilities() As PrintCapabilities
+        Dim sizes As New List(Of PageMediaSize)
+        For Each ps As PaperSize In _settings.PaperSizes
+            sizes.Add(New PageMediaSize(MediaName(ps.PaperName), ps.Width * 0.96, ps.Height * 0.96))
+        Next
+        Return New PrintCapabilities(New ReadOnlyCollection(Of PageMediaSize)(sizes))
+    End Function
+
+    Private Shared Function MediaName(paperName As String) As PageMediaSizeName
+        Select Case paperName
+            Case "A3" : Return PageMediaSizeName.ISOA3
+            Case "A4" : Return PageMediaSizeName.ISOA4
+            Case "A5" : Return PageMediaSizeName.ISOA5
+            Case "JIS B5" : Return PageMediaSizeName.JISB5
+            Case "Envelope B5" : Return PageMediaSizeName.ISOB5Envelope
+            Case "Envelope C5" : Return PageMediaSizeName.ISOC5Envelope
+            Case "Envelope DL" : Return PageMediaSizeName.ISODLEnvelope
+            Case "US Letter", "Letter" : Return PageMediaSizeName.NorthAmericaLetter
+            Case "US Legal", "Legal" : Return PageMediaSizeName.NorthAmericaLegal
+            Case "Executive" : Return PageMediaSizeName.NorthAmericaExecutive
+            Case "Tabloid" : Return PageMediaSizeName.NorthAmericaTabloid
+            Case "Envelope #10" : Return PageMediaSizeName.NorthAmericaNumber10Envelope
+            Case "Envelope Monarch" : Return PageMediaSizeName.NorthAmericaMonarchEnvelope
+            Case Else : Return PageMediaSizeName.Unknown
+        End Select
+    End Function
+End Class
+
+Public Class PrintCapabilities
+    Friend Sub New(sizes As ReadOnlyCollection(Of PageMediaSize))
+        PageMediaSizeCapability = sizes
+    End Sub
+
+    Public ReadOnly Property PageMediaSizeCapability As ReadOnlyCollection(Of PageMediaSize)
+End Class
+
+Public Class PageMediaSize
+    Friend Sub New(mediaSizeName As PageMediaSizeName, width As Double, height As Double)
+        PageMediaSizeName = mediaSizeName
+        Me.Width = width
+        Me.Height = height
+    End Sub
+
+    Public ReadOnly Property PageMediaSizeName As Nullable(Of PageMediaSizeName)
+    Public ReadOnly Property Width As Nullable(Of Double)
+    Public ReadOnly Property Height As Nullable(Of Double)
+End Class
