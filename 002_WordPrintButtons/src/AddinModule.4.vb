@@ -83,7 +83,7 @@ Partial Public Class AddinModule
         End Try
         If Not (WordApp Is Nothing) Then
             ' Only set when the host is a Word application.
-            mywordversion = WordApp.Version
+            mywordversion = Val(WordApp.Version) * 10
         End If
     End Sub
     Private Sub AddinModule_AddinStartupComplete(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyClass.AddinStartupComplete

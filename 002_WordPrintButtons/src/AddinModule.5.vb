@@ -249,7 +249,7 @@ Partial Public Class AddinModule
                 Case Settingsm.Falzmarkenoptionen.FormB_DIN5008_45mm
                     fmtext = language.Getlangtext(4621)
                 Case Settingsm.Falzmarkenoptionen.manualvalue
-                    fmtext = mysettings.TempButtons(myid).Falzmarke.fm1_toppos.ToString & " / " & mysettings.TempButtons(myid).Falzmarke.fm2_toppos.ToString & language.Getlangtext(4622)
+                    fmtext = mysettings.WorkButtons(myid).Falzmarke.fm1_toppos.ToString & " / " & mysettings.WorkButtons(myid).Falzmarke.fm2_toppos.ToString & language.Getlangtext(4622)
             End Select
 
             If mysettings.WorkButtons(myid).Falzmarke.FMAusblenden Then

@@ -12,7 +12,6 @@ Imports System.Printing
 Module Stempel
 #Region "Grundfunktionen"
 
-	Public currentstamps As String
 
 	''' <summary>
 	''' Alle genannten Stempel anzeigen
@@ -344,7 +343,7 @@ Module Stempel
 				lPages = WordDoc.ComputeStatistics(WdStatistic.wdStatisticPages)
 				For i = 1 To lPages Step 1
 					sel = CObj(WordDoc).Selection
-					sel.GoTo(What:=Word.WdGoToItem.wdGoToPage, Which:=Word.WdGoToDirection.wdGoToFirst, Count:=1)
+					sel.GoTo(What:=Word.WdGoToItem.wdGoToPage, Which:=Word.WdGoToDirection.wdGoToFirst, Count:=i)
 					' Canvas at left 5, top 300, width 20, height 600 points.
 					myShape = WordDoc.Shapes.AddCanvas(5.0, 300.0, 20.0, 600.0)
 					' The delete branch finds fold marks only through this tag, so both places

@@ -38,13 +38,13 @@ Partial Class fOptionb
                 ' This entry is added first so that SelectedIndex = 0 below picks it.
                 .AddListboxItemhiddeen(Getlangtext(3508), "", 37, "view", 0.7)
 
-                .AddInfoItem(Getlangtext(4710), Getlangtext(4711))
-                .AddOptionItem(Getlangtext(4712), Getlangtext(4713), 43, 10)
-                .AddCheckItem(Getlangtext(4714), Getlangtext(4715), 38, "sqllitefile", 38, checked:=False)
-                .AddInfoItem(Getlangtext(4720), Getlangtext(4721))
-                .AddOptionItem(Getlangtext(4722), Getlangtext(4723), 43, 20)
-                .AddCheckItem(Getlangtext(4724), Getlangtext(4725), 38, "mssqledit", 38, checked:=False)
-                .AddCheckItem(Getlangtext(4726), Getlangtext(4727), 38, "mssqltabel", 38, checked:=False)
+                .AddInfoItem(Getlangtext(4710), Getlangtext(4711), -1, "", 0.5)
+                .AddOptionItem(Getlangtext(4712), Getlangtext(4713), 43, 10, 42, False, 0.8)
+                .AddCheckItem(Getlangtext(4714), Getlangtext(4715), 38, "sqllitefile", 38, False, 0.8)
+                .AddInfoItem(Getlangtext(4720), Getlangtext(4721), -1, "", 0.5)
+                .AddOptionItem(Getlangtext(4722), Getlangtext(4723), 43, 20, 42, False, 0.8)
+                .AddCheckItem(Getlangtext(4724), Getlangtext(4725), 38, "mssqledit", 38, False, 0.8)
+                .AddCheckItem(Getlangtext(4726), Getlangtext(4727), 38, "mssqltabel", 38, False, 0.8)
 
                 .SelectedIndex = 0
                 .SwapTitelDescription = True
@@ -72,12 +72,12 @@ Partial Class fOptionb
                 .AddListboxItem(Getlangtext(4736), Getlangtext(4737), 87, 50)
                 .AddListboxItem(Getlangtext(4738), Getlangtext(4739), 87, 51)
                 .AddListboxItem(Getlangtext(4740), Getlangtext(4741), 110, 20)
-                .AddInfoItem(Getlangtext(3402), "")
+                .AddInfoItem(Getlangtext(3402), "", -1, "", 0.5)
 
-                .AddCheckItem(Getlangtext(4742), Getlangtext(4743), 43, "startnumzero", 42, checked:=False)
-                .AddCheckItem(Getlangtext(4744), Getlangtext(4745), 38, "nrschrittweite", 38, checked:=False)
-                .AddCheckItem(Getlangtext(4746), Getlangtext(4747), 38, "nroffset", 38, checked:=False)
-                .AddCheckItem(Getlangtext(4748), Getlangtext(4749), 43, "offsetsingle", 42, checked:=False)
+                .AddCheckItem(Getlangtext(4742), Getlangtext(4743), 43, "startnumzero", 42, False, 0.8)
+                .AddCheckItem(Getlangtext(4744), Getlangtext(4745), 38, "nrschrittweite", 38, False, 0.8)
+                .AddCheckItem(Getlangtext(4746), Getlangtext(4747), 38, "nroffset", 38, False, 0.8)
+                .AddCheckItem(Getlangtext(4748), Getlangtext(4749), 43, "offsetsingle", 42, False, 0.8)
 
             End With
 
@@ -87,7 +87,7 @@ Partial Class fOptionb
                 ' Items are emptied before adding, so running this setup again does not stack a
                 ' second entry.
                 .Items.Clear()
-                .AddTextBoxItem(Getlangtext(4750), Getlangtext(4751), 64, "")
+                .AddTextBoxItem(Getlangtext(4750), Getlangtext(4751), 64, "", 0.8)
 
 
                 .Style = mystyle

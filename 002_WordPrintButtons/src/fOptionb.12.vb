@@ -82,7 +82,7 @@ Partial Friend Class fOptionb
         ' lost on reload. The manual stamps and stamps off entries go into their own fields below,
         ' not into this list.
         For Each ite As MyListItems In CType(txtStamp.PopupList, System.Windows.Forms.ListBox).Items
-          If ite.ItemType = ItemType.itemorstv1 And ite.OptTypeSetting.itemchecked Then
+          If ite.ItemType = ItemType.CheckItem And ite.OptTypeSetting.itemchecked Then
             Select Case ite.Key.ToLower
               Case "manualstamps"
               Case "stampsoff"
@@ -255,7 +255,7 @@ Partial Friend Class fOptionb
         ' Index 0 and no selection (-1) both mean optimizing for print. Any other index means
         ' optimizing for the screen.
         If cbo_dfxpsopt.SelectedIndex <= 0 Then
-          serialize.mysettings.TempButtons(viewedbutt).pdfsettings.OptimizeFor = Settingsm.xWdExportOptimizeFor.wdExportOptimizeForPrint
+          serialize.mysettings.TempButtons(viewedbutt).pdfsettings.OptimizeFor = Settingsm.xWdExportOptimizeFor.xwdExportOptimizeForPrint
         Else
           serialize.mysettings.TempButtons(viewedbutt).pdfsettings.OptimizeFor = Settingsm.xWdExportOptimizeFor.xwdExportOptimizeForOnScreen
         End If
@@ -613,7 +613,7 @@ Partial Friend Class fOptionb
         cbo_dfxpsopt.IsChecked("open") = serialize.mysettings.TempButtons(viewedbutt).pdfsettings.OpenAfterExport
 
         ' Any stored value other than print selects index 1.
-        If serialize.mysettings.TempButtons(viewedbutt).pdfsettings.OptimizeFor = Settingsm.xWdExportOptimizeFor.wdExportOptimizeForPrint Then
+        If serialize.mysettings.TempButtons(viewedbutt).pdfsettings.OptimizeFor = Settingsm.xWdExportOptimizeFor.xwdExportOptimizeForPrint Then
           cbo_dfxpsopt.SelectedIndex = 0
         Else
           cbo_dfxpsopt.SelectedIndex = 1

@@ -479,4 +479,215 @@ Partial Friend Class fOptionb
         showinfooutbar2()
     End Sub
 
+    ''' <summary>
+    ''' Shows the fold mark, punch mark, header and footer choices of cb_falzm in its "view" entry,
+    ''' in the words of the toolbar tooltip. Like the write branch of TempButtonToFromViewer, 27 mm
+    ''' wins over 45 mm and 45 mm over the own positions.
+    ''' </summary>
+    Private Sub refresh_cbo_Falzm()
+        Try
+            Dim addinfo As String = ""
+            Dim fmtext As String = ""
+            If cb_falzm.IsChecked("falt_27mm") Then
+                fmtext = Getlangtext(4620)
+            ElseIf cb_falzm.IsChecked("falt_45mm") Then
+                fmtext = Getlangtext(4621)
+            ElseIf cb_falzm.IsChecked("falt_xxmm") Then
+                fmtext = mysettings.TempButtons(viewedbutt).Falzmarke.fm1_toppos.ToString & " / " & mysettings.TempButtons(viewedbutt).Falzmarke.fm2_toppos.ToString & Getlangtext(4622)
+            End If
+            If cb_falzm.IsChecked("falt_entf") Then fmtext = fmtext & Getlangtext(4623)
+            If fmtext <> "" Then addinfo = addinfo & "; " & Getlangtext(4624) & fmtext
+
+            Dim lochtext As String = ""
+            If cb_falzm.IsChecked("loch_mark") Then lochtext = Getlangtext(4625)
+            If cb_falzm.IsChecked("loch_entf") Then lochtext = lochtext & Getlangtext(4623)
+            If lochtext <> "" Then addinfo = addinfo & "; " & Getlangtext(4626) & lochtext
+
+            Dim kopftext As String = ""
+            If cb_falzm.IsChecked("kopf_aus") Then kopftext = Getlangtext(4630)
+            If cb_falzm.IsChecked("kopf_ein") Then kopftext = kopftext & Getlangtext(4631)
+            If kopftext <> "" Then addinfo = addinfo & "; " & Getlangtext(4632) & kopftext
+
+            Dim fusstext As String = ""
+            If cb_falzm.IsChecked("Fuss_aus") Then fusstext = Getlangtext(4630)
+            If cb_falzm.IsChecked("Fuss_ein") Then fusstext = fusstext & Getlangtext(4631)
+            If fusstext <> "" Then addinfo = addinfo & "; " & Getlangtext(4633) & fusstext
+
+            Dim existingListItems As New DalleRa.QualaRio.FluentModule.MyListItems(cb_falzm.GetItemByKey("view"))
+            existingListItems.Description = addinfo
+            cb_falzm.SetItemByKey("view", existingListItems)
+        Catch ex As Exception
+            mylog.AddLogData("refresh_cbo_Falzm:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
+    ''' <summary>The button last copied with cbo_aufgaben's "copbutton", for "pastebutton".</summary>
+    Private copiedbutton As Settingsm.WPButton
+
+    Private Sub lb_buttons_ListboxItemSelectedChanged(ByVal current As DalleRa.QualaRio.FluentModule.MyListItems) Handles lb_buttons.ListboxItemSelectedChanged
+        Try
+            ' The list key is the button's SourceID; the viewer works with its index in TempButtons.
+            Dim seleditem As Integer = Array.FindIndex(mysettings.TempButtons, Function(b) b.SourceID = CInt(current.Key))
+            If seleditem <> -1 Then SetNewViewedButton(seleditem)
+        Catch ex As Exception
+            mylog.AddLogData("lb_buttons_ListboxItemSelectedChanged:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Rebuilds lb_buttons and shows the button with sourceid, or the first one when it is gone.
+    ''' The rebuild sorts TempButtons anew, which moves the buttons, so viewedbutt is cleared first
+    ''' and the viewer is not stored into a moved index.
+    ''' </summary>
+    Private Sub ShowNewButtonList(ByVal sourceid As Integer)
+        viewedbutt = -1
+        outb1_createPrintbuttons()
+        lb_buttons.SilentMode = False
+        lb_buttons.Selected_Key = sourceid.ToString
+        If viewedbutt < 0 Then lb_buttons.SelectedIndex = 0
+        lb_buttons.SilentMode = True
+        ' With no button left the display page is hidden.
+        If viewedbutt < 0 Then SetView()
+    End Sub
+
+    ''' <summary>
+    ''' The button tasks. Each needs its ALLOW_* right, and a new button a free slot within the
+    ''' licence's number of buttons (fopt_MaxPrintButtons), which external buttons don't use up.
+    ''' </summary>
+    Private Sub cbo_aufgaben_CheckboxItemStateChanged(ByVal current As DalleRa.QualaRio.FluentModule.MyListItems) Handles cbo_aufgaben.CheckboxItemStateChanged
+        Try
+            Select Case current.Key
+                Case "addbutton"
+                    If Not UserSettings.Userauth.ALLOW_ADD_NEW_BUTTON Then Exit Sub
+                    If Array.FindAll(mysettings.TempButtons, Function(b) b.OrderNumber > 0 And Not b.IsExternalWP).Length >= fopt_MaxPrintButtons Then
+                        mylog.AddLogData("cbo_aufgaben:", "No new button, the licence allows " & fopt_MaxPrintButtons.ToString, False)
+                        Exit Sub
+                    End If
+                    Dim tmpid As Integer = Array.FindIndex(mysettings.TempButtons, Function(b) b.OrderNumber = 0 And Not b.IsExternalWP)
+                    If tmpid < 0 Then Exit Sub
+                    TempButtonToFromViewer(False)
+                    Dim newbutton As New Settingsm.WPButton(mysettings.TempButtons(tmpid).SourceID)
+                    newbutton.OrderNumber = mysettings.TempButtons.Max(Function(b) b.OrderNumber) + 1
+                    newbutton.OCaption_Butt = Getlangtext(181) & " " & newbutton.SourceID.ToString
+                    mysettings.TempButtons(tmpid) = newbutton
+                    ShowNewButtonList(newbutton.SourceID)
+
+                Case "copbutton"
+                    If Not UserSettings.Userauth.ALLOW_EDIT_BUTTON Or viewedbutt < 0 Then Exit Sub
+                    TempButtonToFromViewer(False)
+                    copiedbutton = mysettings.TempButtons(viewedbutt).Copy
+                    ' The paste entry's title shows the SourceID of the copied button.
+                    Dim tmpitem As New DalleRa.QualaRio.FluentModule.MyListItems(cbo_aufgaben.GetItemByKey("pastebutton"))
+                    tmpitem.Titel = Getlangtext(4020) & "( " & Getlangtext(181) & " " & copiedbutton.SourceID.ToString & ")"
+                    cbo_aufgaben.SetItemByKey("pastebutton", tmpitem)
+
+                Case "pastebutton"
+                    If Not UserSettings.Userauth.ALLOW_EDIT_BUTTON Or viewedbutt < 0 Or copiedbutton Is Nothing Then Exit Sub
+                    If mysettings.TempButtons(viewedbutt).IsExternalWP Then Exit Sub
+                    If MsgBox(Getlangtext(4021) & copiedbutton.SourceID.ToString & "?", vbYesNo, Getlangtext(4022)) = vbYes Then
+                        ' The target keeps its SourceID and OrderNumber, so its list entry and
+                        ' position stay.
+                        Dim pasted As Settingsm.WPButton = copiedbutton.Copy
+                        pasted.IsExternalWP = False
+                        pasted.SourceID = mysettings.TempButtons(viewedbutt).SourceID
+                        pasted.OrderNumber = mysettings.TempButtons(viewedbutt).OrderNumber
+                        mysettings.TempButtons(viewedbutt) = pasted
+                        ShowNewButtonList(pasted.SourceID)
+                    End If
+
+                Case "changepos"
+                    If Not UserSettings.Userauth.ALLOW_ORDER_BUTTON Or viewedbutt < 0 Then Exit Sub
+                    TempButtonToFromViewer(False)
+                    Dim moved As Settingsm.WPButton = mysettings.TempButtons(viewedbutt)
+                    mysettings.SortTempButtonsByOrdernum()
+                    Dim order As New List(Of Settingsm.WPButton)(Array.FindAll(mysettings.TempButtons, Function(b) b.OrderNumber > 0))
+                    Dim myinput As New MyInputBox(Getlangtext(4028), (order.IndexOf(moved) + 1).ToString, "", False, True, True, 1, 3, "0123456789")
+                    myinput.ShowDialog(Me)
+                    If Not myinput.Canceled Then
+                        ' The positions count from 1; the buttons are numbered anew in their new order.
+                        order.Remove(moved)
+                        order.Insert(Math.Max(0, Math.Min(order.Count, CInt(Val(myinput.TextInput)) - 1)), moved)
+                        For i As Integer = 0 To order.Count - 1
+                            order(i).OrderNumber = i + 1
+                        Next
+                    End If
+                    ShowNewButtonList(moved.SourceID)
+
+                Case "delbutton"
+                    If Not UserSettings.Userauth.ALLOW_DELETE_BUTTON Or viewedbutt < 0 Then Exit Sub
+                    With mysettings.TempButtons(viewedbutt)
+                        If .IsExternalWP Then
+                            MsgBox(Getlangtext(4023) & .OCaption_Butt & Getlangtext(4024), vbOKOnly, Getlangtext(4025))
+                        ElseIf MsgBox(Getlangtext(4026) & "(" & .SourceID.ToString & ") " & .OCaption_Butt & Getlangtext(4027), vbYesNo, Getlangtext(4025)) = vbYes Then
+                            ' The slot keeps its SourceID and becomes an unused default button.
+                            mysettings.TempButtons(viewedbutt) = New Settingsm.WPButton(.SourceID)
+                            ShowNewButtonList(-1)
+                        End If
+                    End With
+            End Select
+        Catch ex As Exception
+            mylog.AddLogData("cbo_aufgaben_CheckboxItemStateChanged:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Only one fold mark type is kept, as the write branch of TempButtonToFromViewer stores it;
+    ''' "falt_eing" asks for the own positions, top / bottom in mm. The summary follows each change.
+    ''' </summary>
+    Private Sub cb_falzm_CheckboxItemStateChanged(ByVal current As DalleRa.QualaRio.FluentModule.MyListItems) Handles cb_falzm.CheckboxItemStateChanged
+        Try
+            Select Case current.Key
+                Case "falt_27mm", "falt_45mm", "falt_xxmm"
+                    If cb_falzm.IsChecked(current.Key) Then
+                        For Each key As String In New String() {"falt_27mm", "falt_45mm", "falt_xxmm"}
+                            If key <> current.Key Then cb_falzm.IsChecked(key) = False
+                        Next
+                    End If
+                Case "falt_eing"
+                    With mysettings.TempButtons(viewedbutt).Falzmarke
+                        Dim myinput As New MyInputBox(Getlangtext(4600), Str(.fm1_toppos).Trim & " / " & Str(.fm2_toppos).Trim, "", False, True, True, 1, 32767, "0123456789./ ")
+                        myinput.ShowDialog(Me)
+                        If Not myinput.Canceled Then
+                            Dim pos() As String = myinput.TextInput.Split("/"c)
+                            .fm1_toppos = Val(pos(0))
+                            If pos.Length > 1 Then .fm2_toppos = Val(pos(1))
+                        End If
+                    End With
+            End Select
+            refresh_cbo_Falzm()
+        Catch ex As Exception
+            mylog.AddLogData("cb_falzm_CheckboxItemStateChanged:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The button's stamps, its manual stamps (names asked for, comma separated) and stamps off,
+    ''' stored as the write branch of TempButtonToFromViewer stores them.
+    ''' </summary>
+    Private Sub txtStamp_CheckboxItemStateChanged(ByVal current As DalleRa.QualaRio.FluentModule.MyListItems) Handles txtStamp.CheckboxItemStateChanged
+        Try
+            With mysettings.TempButtons(viewedbutt)
+                Select Case current.Key
+                    Case "manualstamps"
+                        Dim myinput As New MyInputBox(Getlangtext(3427), .OStampsManual_Butt, "", False, True, True, 0, 32767, "")
+                        myinput.ShowDialog(Me)
+                        If myinput.Canceled Then Exit Sub
+                        .OStampsManual_Butt = myinput.TextInput.Trim
+                        txtStamp.SetDescriptionByKey("manualstamps", .OStampsManual_Butt)
+                        txtStamp.AdditionalOptionInfo = If(.OStampsManual_Butt <> "", "; (" & .OStampsManual_Butt & ")", "")
+                    Case "stampsoff"
+                        .OStampsOff_Butt = txtStamp.IsChecked("stampsoff")
+                    Case Else
+                        Dim erg As String = ""
+                        For Each ite As MyListItems In txtStamp.PopupList.Items
+                            If ite.ItemType = ItemType.CheckItem AndAlso ite.OptTypeSetting.itemchecked = optionstate.istrue AndAlso ite.Key <> "manualstamps" AndAlso ite.Key <> "stampsoff" Then erg = erg & ite.Key & ","
+                        Next
+                        .OStamps_Butt = erg
+                End Select
+            End With
+        Catch ex As Exception
+            mylog.AddLogData("txtStamp_CheckboxItemStateChanged:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
 End Class

@@ -89,7 +89,7 @@ Partial Class fOptionb
                     cbo_dfxpsopt.Visible = True
                     lstpagespdf.Visible = True
                     ' The from/to page fields appear only for the wdExportFromTo range.
-                    If (mysettings.TempButtons(viewedbutt).pdfsettings.exportrange = Settingsm.xWdExportRange.wdExportFromTo) Then
+                    If (mysettings.TempButtons(viewedbutt).pdfsettings.exportrange = Settingsm.xWdExportRange.xwdExportFromTo) Then
                         lbl_pdffrom.Visible = True
                         nupd_from.Visible = True
                         lbl_pdfto.Visible = True
@@ -411,5 +411,46 @@ Partial Class fOptionb
     End Sub
 
 
+
+    ''' <summary>
+    ''' Shows the print settings that need the printer's capabilities. While none are known
+    ''' (TempPrintCapabilites Nothing) orientation, duplex, colour and stapling show "--" and are
+    ''' disabled, so the write branch of TempButtonToFromViewer keeps the button's values; once they
+    ''' are known the four lists are enabled on the button's values. The page zoom list
+    ''' (cbo_scalepagesize) offers "nozoom" and the printer's paper sizes, keyed by their
+    ''' PageMediaSizeName as the write branch reads them.
+    ''' </summary>
+    Private Sub Refr_cbo_hochform()
+        Try
+            Dim known As Boolean = Not IsNothing(mysettings.TempPrintCapabilites)
+            Dim lists() As DalleRa.QualaRio.ComboBoxes.Combobox = {cbo_hochform, cbo_duplex, cbo_color, cbo_heften}
+            Dim keys() As String = {CInt(mysettings.TempButtons(viewedbutt).OVT_PageOrientation).ToString, CInt(mysettings.TempButtons(viewedbutt).OVT_Duplexing).ToString,
+                                    CInt(mysettings.TempButtons(viewedbutt).OVT_Color).ToString, CInt(mysettings.TempButtons(viewedbutt).OVT_Stapling).ToString}
+            For i As Integer = 0 To lists.Length - 1
+                lists(i).SetVisibleByKey("refresh", Not known)
+                lists(i).Enabled = known
+                If known Then
+                    lists(i).Selected_Key = keys(i)
+                Else
+                    lists(i).Selected_Key = "refresh"
+                End If
+            Next
+
+            With cbo_scalepagesize
+                .ClearAll()
+                .AddListboxItem(Getlangtext(4200), Getlangtext(4201), 31, "nozoom", 0.8)
+                If known Then
+                    For Each mediasize As PageMediaSize In mysettings.TempPrintCapabilites.PageMediaSizeCapability
+                        .AddListboxItem(mediasize.PageMediaSizeName.Value.ToString, Getlangtext(4202), 24, mediasize.PageMediaSizeName.Value.ToString, 0.8)
+                    Next
+                End If
+                ' "nozoom" first, so a zoom the printer doesn't offer shows as no zoom.
+                .Selected_Key = "nozoom"
+                .Selected_Key = mysettings.TempButtons(viewedbutt).PageZoom.Name
+            End With
+        Catch ex As Exception
+            mylog.AddLogData("Refr_cbo_hochform:", "Error " & ex.Message, True)
+        End Try
+    End Sub
 
 End Class

@@ -651,4 +651,49 @@ showdesigner:
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The stamp's text, size, figure and angle go into the viewed stamp at once, and the preview is
+    ''' drawn anew from it, as Timer1 draws it.
+    ''' </summary>
+    Private Sub txt_stamptext_TextChanged(ByVal current As DalleRa.QualaRio.FluentModule.MyListItems) Handles txt_stamptext.TextChanged
+        If viewedstamp < 0 Then Exit Sub
+        serialize.mysettings.TempStamps(viewedstamp).stamptext = current.Titel
+        Timer1_Tick(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub cbo_stampsize_ListboxItemSelectedChanged(ByVal current As DalleRa.QualaRio.FluentModule.MyListItems) Handles cbo_stampsize.ListboxItemSelectedChanged
+        If viewedstamp < 0 Then Exit Sub
+        serialize.mysettings.TempStamps(viewedstamp).stampsize = CInt(current.Key)
+        Timer1_Tick(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub cbo_stampstyle_ListboxItemSelectedChanged(ByVal current As DalleRa.QualaRio.FluentModule.MyListItems) Handles cbo_stampstyle.ListboxItemSelectedChanged
+        If viewedstamp < 0 Then Exit Sub
+        serialize.mysettings.TempStamps(viewedstamp).stampdesign = CInt(current.Key)
+        Timer1_Tick(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub trb_stampangel_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trb_stampangel.Scroll
+        If viewedstamp < 0 Then Exit Sub
+        serialize.mysettings.TempStamps(viewedstamp).stampangel = trb_stampangel.Value
+        Timer1_Tick(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub btn_stampstampcolorchoose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_stampstampcolorchoose.Click
+        Try
+            With ColorDialog1
+                .Color = serialize.mysettings.TempStamps(viewedstamp).stampcolor
+
+                ' As for the text colour: on Cancel, .Color keeps the stamp's colour.
+                .ShowDialog()
+
+                serialize.mysettings.TempStamps(viewedstamp).stampcolor = .Color
+                lbl_stamppreviewcolor.BackColor = .Color
+
+            End With
+        Catch ex As Exception
+            mylog.AddLogData("btn_stampstampcolorchoose_Click:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
 End Class

@@ -500,4 +500,36 @@ Partial Friend Class fOptionb
     End Sub
 
 
+    ''' <summary>
+    ''' Keeps the dialog's edits: the viewed button and stamp go back into their temp copies, the
+    ''' settings page's language and toolbar style into the settings, and the temp copies become the
+    ''' work copies. They are saved where ALLOW_Save_SETTINGS allows, and the dialog password goes to
+    ''' My.Settings. DoSettings rebuilds the buttons once the dialog is closed.
+    ''' </summary>
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+        Try
+            TempButtonToFromViewer(False)
+            TempStampToFromViewer(False)
+            mysettings.mygeneralsett.UILanguage = CInt(cbo_langsett.Selected_Key)
+            mysettings.UseSmalToolbar = (cbo_toolbarart.Selected_Key = "short")
+            mysettings.CreateWorkButtons(False)
+            mysettings.CreateWorkStamps(False)
+            If UserSettings.Userauth.ALLOW_Save_SETTINGS Then savesettings()
+            My.Settings.password = temp_MySettingspassword
+            My.Settings.usepassword = temp_MySettingsusepassword
+            My.Settings.Save()
+        Catch ex As Exception
+            mylog.AddLogData("cmdOK_Click:", "Error " & ex.Message, True)
+        End Try
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Closes and keeps nothing: the temp copies are left behind, and the next opening builds them
+    ''' from the work copies again.
+    ''' </summary>
+    Private Sub cmdAbort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAbort.Click
+        Me.Close()
+    End Sub
+
 End Class

@@ -657,4 +657,26 @@ Partial Friend Class fOptionb
     End Sub
 
 
+    ''' <summary>
+    ''' The button pages are editable only where the write branch of TempButtonToFromViewer stores
+    ''' the edits: not for an external button and not without ALLOW_EDIT_BUTTON. A disabled page is
+    ''' painted in the group-down colours.
+    ''' </summary>
+    Private Sub UserAccessview()
+        Try
+            Dim editable As Boolean = Not mysettings.TempButtons(viewedbutt).IsExternalWP And UserSettings.Userauth.ALLOW_EDIT_BUTTON
+            Me.pnl_anzeige.Enabled = editable
+            Me.pnl_printer.Enabled = editable
+            Me.pnl_dokument.Enabled = editable
+            Me.pnl_pdf.Enabled = editable
+        Catch ex As Exception
+            mylog.AddLogData("Set View:", "Error while set user access " & ex.Message, True)
+        End Try
+    End Sub
+
+    Private Sub cmd_help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_help.Click
+        ' The same help as OutBar1's "help" item.
+        OutBar1_ItemClick(OutBar1, New OutBar.ItemClickEventArgs("help", 0))
+    End Sub
+
 End Class

@@ -288,11 +288,11 @@ Partial Friend Class fOptionb
                 .ImageList = ImageList_jrlists
                 .ImageList_NonListboxItems = ImageList_jrlists
                 .AddListboxItemhiddeen(language.Getlangtext(3425), "", 35, "", 0.5)
-                .AddCheckItem(language.Getlangtext(3407), language.Getlangtext(3408), 39, "addbutton", 39, False, 1.0, , , Not UserSettings.Userauth.ALLOW_ADD_NEW_BUTTON)
-                .AddCheckItem(language.Getlangtext(3409), language.Getlangtext(3410), 66, "copbutton", 66, False, 1.0, , , Not UserSettings.Userauth.ALLOW_EDIT_BUTTON)
-                .AddCheckItem(language.Getlangtext(3411), language.Getlangtext(3412), 68, "pastebutton", 68, False, 1.0, , , Not UserSettings.Userauth.ALLOW_EDIT_BUTTON)
-                .AddCheckItem(language.Getlangtext(3413), language.Getlangtext(3414), 69, "changepos", 69, False, 1.0, , , Not UserSettings.Userauth.ALLOW_ORDER_BUTTON)
-                .AddCheckItem(language.Getlangtext(3415), language.Getlangtext(3416), 67, "delbutton", 67, False, 1.0, , , Not UserSettings.Userauth.ALLOW_DELETE_BUTTON)
+                .AddCheckItem(language.Getlangtext(3407), language.Getlangtext(3408), 39, "addbutton", 39, False, 1.0, "", "", Not UserSettings.Userauth.ALLOW_ADD_NEW_BUTTON)
+                .AddCheckItem(language.Getlangtext(3409), language.Getlangtext(3410), 66, "copbutton", 66, False, 1.0, "", "", Not UserSettings.Userauth.ALLOW_EDIT_BUTTON)
+                .AddCheckItem(language.Getlangtext(3411), language.Getlangtext(3412), 68, "pastebutton", 68, False, 1.0, "", "", Not UserSettings.Userauth.ALLOW_EDIT_BUTTON)
+                .AddCheckItem(language.Getlangtext(3413), language.Getlangtext(3414), 69, "changepos", 69, False, 1.0, "", "", Not UserSettings.Userauth.ALLOW_ORDER_BUTTON)
+                .AddCheckItem(language.Getlangtext(3415), language.Getlangtext(3416), 67, "delbutton", 67, False, 1.0, "", "", Not UserSettings.Userauth.ALLOW_DELETE_BUTTON)
 
                 .SelectedIndex = 0
                 .RefreshALL()
@@ -309,11 +309,11 @@ Partial Friend Class fOptionb
                 .ImageList = ImageList_jrlists
                 .ImageList_NonListboxItems = ImageList_jrlists
                 .AddListboxItemhiddeen(language.Getlangtext(3425), "", 35, "", 0.5)
-                .AddCheckItem(language.Getlangtext(3417), language.Getlangtext(3418), 39, "addbutton", 39, False, 1.0, , , Not UserSettings.Userauth.ALLOW_ADD_NEW_WATERMARK)
-                .AddCheckItem(language.Getlangtext(4705), language.Getlangtext(4707), 39, "addbuttonNr", 39, False, 1.0, , , Not UserSettings.Userauth.ALLOW_ADD_NEW_WATERMARK)
-                .AddCheckItem(language.Getlangtext(3419), language.Getlangtext(3420), 66, "copbutton", 66, False, 1.0, , , Not UserSettings.Userauth.ALLOW_EDIT_WATERMARK)
-                .AddCheckItem(language.Getlangtext(3421), language.Getlangtext(3422), 68, "pastebutton", 68, False, 1.0, , , Not UserSettings.Userauth.ALLOW_EDIT_WATERMARK)
-                .AddCheckItem(language.Getlangtext(3423), language.Getlangtext(3424), 67, "delbutton", 67, False, 1.0, , , Not UserSettings.Userauth.ALLOW_DELETE_WATERMARK)
+                .AddCheckItem(language.Getlangtext(3417), language.Getlangtext(3418), 39, "addbutton", 39, False, 1.0, "", "", Not UserSettings.Userauth.ALLOW_ADD_NEW_WATERMARK)
+                .AddCheckItem(language.Getlangtext(4705), language.Getlangtext(4707), 39, "addbuttonNr", 39, False, 1.0, "", "", Not UserSettings.Userauth.ALLOW_ADD_NEW_WATERMARK)
+                .AddCheckItem(language.Getlangtext(3419), language.Getlangtext(3420), 66, "copbutton", 66, False, 1.0, "", "", Not UserSettings.Userauth.ALLOW_EDIT_WATERMARK)
+                .AddCheckItem(language.Getlangtext(3421), language.Getlangtext(3422), 68, "pastebutton", 68, False, 1.0, "", "", Not UserSettings.Userauth.ALLOW_EDIT_WATERMARK)
+                .AddCheckItem(language.Getlangtext(3423), language.Getlangtext(3424), 67, "delbutton", 67, False, 1.0, "", "", Not UserSettings.Userauth.ALLOW_DELETE_WATERMARK)
 
                 .SelectedIndex = 0
                 .RefreshALL()
@@ -330,7 +330,7 @@ Partial Friend Class fOptionb
     ''' </summary>
     Private Sub outb1_createPrintbuttons()
         Try
-            Dim buttstyle As New Myliststyle(Themes.Themecolor.Black)
+            Dim buttstyle As New Myliststyle(Themes.Blue)
             Dim akt As Integer
             buttstyle.ListItemStyle.ImageAreaWidth = 40
             With Me.lb_buttons
@@ -377,5 +377,210 @@ Partial Friend Class fOptionb
         End Try
     End Sub
 
+
+    ''' <summary>
+    ''' Stores the protection checkboxes in the settings and shows the result in the "view" entry:
+    ''' whether protection is suspended, the masked passwords and the re-protection.
+    ''' </summary>
+    Private Sub refresh_cbo_protdoc()
+        Try
+            mysettings.Do_Unprotect = cbo_protdoc.IsChecked("unprotext")
+            mysettings.Do_Reprotect = cbo_protdoc.IsChecked("restoresecure")
+            ' Passwords and re-protection only matter while protection is suspended.
+            Dim addinfo As String = language.Getlangtext(844)
+            If mysettings.Do_Unprotect Then
+                addinfo = language.Getlangtext(841)
+                If mysettings.Do_Unprotect_Passwords <> "" Then addinfo = addinfo & "; " & language.Getlangtext(842) & ": " & HidePassword(mysettings.Do_Unprotect_Passwords)
+                If mysettings.Do_Reprotect Then addinfo = addinfo & "; " & language.Getlangtext(843)
+            End If
+            Dim existingListItems As New DalleRa.QualaRio.FluentModule.MyListItems(cbo_protdoc.GetItemByKey("view"))
+            existingListItems.Description = addinfo
+            cbo_protdoc.SetItemByKey("view", existingListItems)
+        Catch ex As Exception
+            mylog.AddLogData("refresh_cbo_protdoc:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Takes the dialog's password protection from cbo_access into the temp copy that the dialog
+    ''' keeps, shows the masked password, and marks the "view" entry with the locked (47) or open
+    ''' (48) password image.
+    ''' </summary>
+    Private Sub refresh_cbo_access()
+        Try
+            temp_MySettingsusepassword = cbo_access.IsChecked("protect")
+            cbo_access.SetDescriptionByKey("defpasswords", HidePassword(temp_MySettingspassword))
+            Dim existingListItems As New DalleRa.QualaRio.FluentModule.MyListItems(cbo_access.GetItemByKey("view"))
+            If temp_MySettingsusepassword Then
+                existingListItems.ImageIndex = 47
+                existingListItems.Description = language.Getlangtext(507)
+            Else
+                existingListItems.ImageIndex = 48
+                existingListItems.Description = language.Getlangtext(504)
+            End If
+            cbo_access.SetItemByKey("view", existingListItems)
+        Catch ex As Exception
+            mylog.AddLogData("refresh_cbo_access:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
+
+    ''' <summary>The web site whose pages the order and video entries open, named by the entry's key.</summary>
+    Private Const webpages As String = "http://www.vendor.example/"
+
+    Private Sub btn_customerhelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_customerhelp.Click
+        ExecuteFile(UserSettings.Settings.CUSTOMER_HELPFILE.Trim)
+    End Sub
+
+    Private Sub _lblVersion_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _lblVersion_3.Click
+        ' The label shows the web address without its scheme.
+        ExecuteFile("http://" & _lblVersion_3.Text.Trim)
+    End Sub
+
+    ''' <summary>
+    ''' Asks for the password of this dialog. Like the "protect" check it is kept in the temp copy
+    ''' and reaches My.Settings with OK.
+    ''' </summary>
+    Private Sub btn_passwordprot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_passwordprot.Click
+        Try
+            Dim myinput As New MyInputBox(language.Getlangtext(501), temp_MySettingspassword, language.Getlangtext(500), True, True, True, 0, 32767, "")
+            myinput.ShowDialog(Me)
+            If Not myinput.Canceled Then
+                temp_MySettingspassword = myinput.TextInput
+                refresh_cbo_access()
+            End If
+        Catch ex As Exception
+            mylog.AddLogData("btn_passwordprot_Click:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The check entries ask for the captions of the standard print, stamp and settings buttons; a
+    ''' caption "OFF" hides that button (doSetButtons). The long or short toolbar is taken with OK.
+    ''' </summary>
+    Private Sub cbo_toolbarart_CheckboxItemStateChanged(ByVal current As MyListItems) Handles cbo_toolbarart.CheckboxItemStateChanged
+        Try
+            Dim caption As String
+            Select Case current.Key
+                Case "standprint"
+                    caption = mysettings.StandPrintButtonBez
+                Case "stamp"
+                    caption = mysettings.Stampbuttonbez
+                Case "settings"
+                    caption = mysettings.SettingsButtonBez
+                Case Else
+                    Exit Sub
+            End Select
+            Dim myinput As New MyInputBox(current.Titel, caption, "", False, True, True, 1, 32767, "")
+            myinput.ShowDialog(Me)
+            If myinput.Canceled Then Exit Sub
+            caption = myinput.TextInput.Trim
+            Select Case current.Key
+                Case "standprint"
+                    mysettings.StandPrintButtonBez = caption
+                Case "stamp"
+                    mysettings.Stampbuttonbez = caption
+                Case "settings"
+                    mysettings.SettingsButtonBez = caption
+            End Select
+            cbo_toolbarart.SetDescriptionByKey(current.Key, caption)
+        Catch ex As Exception
+            mylog.AddLogData("cbo_toolbarart_CheckboxItemStateChanged:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' "defpasswords" asks for the passwords that unprotect a document; the checks are taken by
+    ''' refresh_cbo_protdoc.
+    ''' </summary>
+    Private Sub cbo_protdoc_CheckboxItemStateChanged(ByVal current As MyListItems) Handles cbo_protdoc.CheckboxItemStateChanged
+        Try
+            If current.Key = "defpasswords" Then
+                Dim myinput As New MyInputBox(language.Getlangtext(842), mysettings.Do_Unprotect_Passwords, "", False, True, True, 0, 32767, "")
+                myinput.ShowDialog(Me)
+                If myinput.Canceled Then Exit Sub
+                mysettings.Do_Unprotect_Passwords = myinput.TextInput.Trim
+                cbo_protdoc.SetDescriptionByKey("defpasswords", mysettings.Do_Unprotect_Passwords)
+            End If
+            refresh_cbo_protdoc()
+        Catch ex As Exception
+            mylog.AddLogData("cbo_protdoc_CheckboxItemStateChanged:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
+    Private Sub cbo_access_CheckboxItemStateChanged(ByVal current As MyListItems) Handles cbo_access.CheckboxItemStateChanged
+        If current.Key = "defpasswords" Then
+            btn_passwordprot_Click(btn_passwordprot, EventArgs.Empty)
+        Else
+            refresh_cbo_access()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' "load" takes the settings of a chosen file, which OK then saves to the settings file in use,
+    ''' and builds the dialog again over them. "save" writes the settings with the dialog's edits to
+    ''' a chosen file.
+    ''' </summary>
+    Private Sub cbo_saveas_CheckboxItemStateChanged(ByVal current As MyListItems) Handles cbo_saveas.CheckboxItemStateChanged
+        Try
+            Select Case current.Key
+                Case "load"
+                    OpenFileDialog1.FileName = ""
+                    OpenFileDialog1.Filter = "WordPrintButtons (*.wpb)|*.wpb|All files|*.*"
+                    If OpenFileDialog1.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+                    Dim savepath As String = mysettings.loadavepathb
+                    loadsettings(OpenFileDialog1.FileName, True)
+                    mysettings.loadavepathb = savepath
+                    ' The licence data came with the file.
+                    getregistr()
+                    fOptions_Load(Me, EventArgs.Empty)
+                Case "save"
+                    SaveFileDialog1.FileName = System.IO.Path.GetFileName(mysettings.loadavepathb)
+                    SaveFileDialog1.Filter = "WordPrintButtons (*.wpb)|*.wpb|All files|*.*"
+                    If SaveFileDialog1.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+                    TempButtonToFromViewer(False)
+                    TempStampToFromViewer(False)
+                    streamtofile(SaveFileDialog1.FileName, mysettings, False)
+                    cbo_saveas.AdditionalTitelInfo = System.IO.Path.GetFileName(CurrentSettingsLoadedFrom)
+                    cbo_saveas.AdditionalOptionInfo = System.IO.Path.GetDirectoryName(CurrentSettingsLoadedFrom)
+            End Select
+        Catch ex As Exception
+            mylog.AddLogData("cbo_saveas_CheckboxItemStateChanged:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The order entries open the order pages with the Print-Button-ID (text 107). "free" switches
+    ''' to the free edition and "inscode" takes a typed unlock code. Both go through getregistr, so
+    ''' only a code that its checks accept unlocks; any other stays a demo.
+    ''' </summary>
+    Private Sub cbo_reg_CheckboxItemStateChanged(ByVal current As MyListItems) Handles cbo_reg.CheckboxItemStateChanged
+        Try
+            Select Case current.Key
+                Case "orderst", "orderadv", "offer"
+                    ExecuteFile(webpages & current.Key & "?id=" & mysettings.mygeneralsett.myuniqueId)
+                    Exit Sub
+                Case "free"
+                    mysettings.mygeneralsett.myregcodeuniqueId = "Free"
+                Case "inscode"
+                    Dim myinput As New MyInputBox(language.Getlangtext(105), mysettings.mygeneralsett.myregcodeuniqueId, language.Getlangtext(111), False, True, True, 1, 32767, "")
+                    myinput.ShowDialog(Me)
+                    If myinput.Canceled Then Exit Sub
+                    mysettings.mygeneralsett.myregcodeuniqueId = myinput.TextInput.Trim
+                Case Else
+                    Exit Sub
+            End Select
+            getregistr()
+            fopt_MaxPrintButtons = MaxPrintButtons
+            showdaysleft()
+        Catch ex As Exception
+            mylog.AddLogData("cbo_reg_CheckboxItemStateChanged:", "Error " & ex.Message, True)
+        End Try
+    End Sub
+
+    Private Sub cbo_videotut_CheckboxItemStateChanged(ByVal current As MyListItems) Handles cbo_videotut.CheckboxItemStateChanged
+        ' Each entry's key names its tutorial page.
+        ExecuteFile(webpages & current.Key)
+    End Sub
 
 End Class

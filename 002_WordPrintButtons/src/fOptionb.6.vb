@@ -298,4 +298,68 @@ Partial Friend Class fOptionb
 
 	End Sub
 
+	''' <summary>
+	''' RefrListStamp:
+	''' Fills txtStamp with the stamps a button can insert, then the manual stamps and stamps off
+	''' entries. A stamp's key is its index in the stamp list, which is how the toolbar tooltip
+	''' reads OStamps_Butt. Checks and manual stamp names made before the rebuild are kept, so a
+	''' viewed button loses no edit.
+	''' </summary>
+	Private Sub RefrListStamp()
+		Try
+			Dim checkedkeys As New List(Of String)
+			For Each ite As MyListItems In txtStamp.PopupList.Items
+				If ite.ItemType = ItemType.CheckItem AndAlso ite.OptTypeSetting.itemchecked = optionstate.istrue Then checkedkeys.Add(ite.Key)
+			Next
+			Dim manualstamps As String = txtStamp.GetDescriptionByKey("manualstamps")
+
+			With txtStamp
+				.ClearAll()
+				.AddListboxItemhiddeen(Getlangtext(148), "", 57, "view", 0.7) '' "Dokument stempeln"
+				.AddInfoItem(Getlangtext(4001), "", -1, "", 0.5) '' Stempelauswahl
+				For i As Integer = 0 To mysettings.TempStamps.Length - 1
+					' Unused slots (OrderNumber 0) are no stamps. The checked text is the stamp's
+					' name, so the box lists the chosen stamps.
+					If mysettings.TempStamps(i).OrderNumber > 0 Then
+						.AddCheckItem(mysettings.TempStamps(i).stampname, Getlangtext(470) & " " & mysettings.TempStamps(i).SourceID.ToString, 43, i.ToString, 42, False, 0.8, mysettings.TempStamps(i).stampname, "", False)
+					End If
+				Next
+				.AddInfoItem(Getlangtext(3402), "", -1, "", 0.5)
+				' The description holds the comma separated names of the manual stamps.
+				.AddCheckItem(Getlangtext(3426), manualstamps, 38, "manualstamps", 38, False, 0.8)
+				.AddCheckItem(Getlangtext(3428), Getlangtext(3429), 43, "stampsoff", 42, False, 0.8, Getlangtext(3428), "", False)
+				For Each key As String In checkedkeys
+					.IsChecked(key) = True
+				Next
+				.SelectedIndex = 0
+			End With
+		Catch ex As Exception
+			mylog.AddLogData("Set View:", "Error while create stamp list of button " & ex.Message, True)
+		End Try
+	End Sub
+
+	''' <summary>
+	''' RefrListNAeButt:
+	''' Fills lstNaeButton with the buttons that can follow the viewed button (PNextButt). Key "0"
+	''' is no next button; the others are keyed by SourceID, as in lb_buttons. The viewed button is
+	''' left out, so a button can't follow itself.
+	''' </summary>
+	Private Sub RefrListNAeButt()
+		Try
+			With lstNaeButton
+				.ClearAll()
+				.AddListboxItemToolIcon(Getlangtext(139), "", 31, "0", 0.7) '' "Kein nächster Druckauftrag"
+				.AddInfoItem(Getlangtext(147), "", -1, "", 0.5) '' "Nächster Druckauftrag"
+				For i As Integer = 0 To mysettings.TempButtons.Length - 1
+					If mysettings.TempButtons(i).OrderNumber > 0 And i <> viewedbutt Then
+						.AddListboxItem(mysettings.TempButtons(i).OCaption_Butt, Getlangtext(181) & " " & mysettings.TempButtons(i).SourceID.ToString, CInt(mysettings.TempButtons(i).ButtonIconIndex), mysettings.TempButtons(i).SourceID.ToString, 0.7)
+					End If
+				Next
+				.SelectedIndex = 0
+			End With
+		Catch ex As Exception
+			mylog.AddLogData("Set View:", "Error while create next button list " & ex.Message, True)
+		End Try
+	End Sub
+
 End Class

@@ -185,8 +185,8 @@ Partial Class fOptionb
                 ' assignment.
                 .AddListboxItemhiddeen(language.Getlangtext(3001) & " " & language.Getlangtext(1060), "", 37, "", 0.8) ''nur dokument speichern
                 .AddInfoItem(language.Getlangtext(3402), "", -1, "", 0.5)
-                .AddCheckItem(language.Getlangtext(1055), "", 43, "schrsch", 42, False, 0.8, language.Getlangtext(1046))
-                .AddCheckItem(language.Getlangtext(1056), "", 43, "forminh", 42, False, 0.8, language.Getlangtext(1047))
+                .AddCheckItem(language.Getlangtext(1055), "", 43, "schrsch", 42, False, 0.8, language.Getlangtext(1046), "", False)
+                .AddCheckItem(language.Getlangtext(1056), "", 43, "forminh", 42, False, 0.8, language.Getlangtext(1047), "", False)
 
                 .AddCheckItem(language.Getlangtext(1057), "", 38, "dokoeffnpassw", 38, False, 0.8)
                 .AddCheckItem(language.Getlangtext(1058), "", 38, "dokchangepassw", 38, False, 0.8)
@@ -212,7 +212,7 @@ Partial Class fOptionb
                 .AddListboxItem(language.Getlangtext(1040), language.Getlangtext(1041), 89, "saveas", 0.8)
                 .AddListboxItem(language.Getlangtext(1042), language.Getlangtext(1043), 88, "saveas", 0.8)
                 .AddInfoItem(language.Getlangtext(3402), "", -1, "", 0.5)
-                .AddCheckItem(language.Getlangtext(1044), "", 43, "open", 42, False, 0.8, language.Getlangtext(1044))
+                .AddCheckItem(language.Getlangtext(1044), "", 43, "open", 42, False, 0.8, language.Getlangtext(1044), "", False)
 
                 .SwapCheckInfosToTitel = True
             End With

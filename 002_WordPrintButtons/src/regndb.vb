@@ -48,6 +48,7 @@ Public Class regndb
 
 
         DBInfos.GutFormat = "<J3><M2><T2><N_05_0>"
+        DBInfos.dbIncrementStep = 1
 
 
 
@@ -102,6 +103,44 @@ Public Class regndb
     End Function
     Friend Function GetGlobalInfo(ByVal myType As getinfotypes) As Boolean
         Return connector.GetGlobalInfo(DBInfos, myType)
+    End Function
+    ''' <summary>
+    ''' rgnr on xdate in this register's format (RGnFormat), as GetNextNumber would hand it out. The
+    ''' dialog previews the next number with it.
+    ''' </summary>
+    Friend Function GetRgInFormatPreview(ByVal rgnr As Long, ByVal xdate As DateTime) As String
+        If reFormate Is Nothing Then CreateFormats()
+        Return GetRgInFormat(rgnr, xdate, DBInfos)
+    End Function
+    ''' <summary>
+    ''' Draws the next number on xdate from the opened register (OpenDBInfo), stores it and returns
+    ''' it in RGnFormat; "" when it could not be stored. An entry is added first: its id, counted
+    ''' from the first id of xdate's time span, is the number of steps. The first number of a span
+    ''' is 1 (0 with ZeroBasedNumbers) plus the offset; with OffsetOnlyFirstTimerange the offset
+    ''' counts only in the span in which the register was created.
+    ''' </summary>
+    Friend Function GetNextNumber(ByVal xdate As DateTime) As String
+        If reFormate Is Nothing Then CreateFormats()
+        ' continuenumber keeps this span, the whole register: SetTimespanfromDate leaves it.
+        DBInfos.TimespanFrom = DateTime.MinValue
+        DBInfos.Timespanto = DateTime.MaxValue
+        SetTimespanfromDate(xdate)
+        DBInfos.GetGuidID.dbguid = GETGUID()
+        DBInfos.GetGuidID.dbdate = xdate
+        If connector.NewEntry(DBInfos, UserName) = False Then Return ""
+        If GetGlobalInfo(getinfotypes.firstidfortimespan) = False Then Return ""
+
+        Dim xnr As Long = 1
+        If (DBInfos.dboptions And globadboptions.ZeroBasedNumbers) <> 0 Then xnr = 0
+        If (DBInfos.dboptions And globadboptions.OffsetOnlyFirstTimerange) = 0 Or
+            (DBInfos.dbcreateddate >= DBInfos.TimespanFrom And DBInfos.dbcreateddate <= DBInfos.Timespanto) Then
+            xnr = xnr + DBInfos.dbOffsetnr
+        End If
+        xnr = xnr + (DBInfos.GetGuidID.dbid - DBInfos.StartIDForTimespan) * DBInfos.dbIncrementStep
+
+        Dim xrgnumber As String = GetRgInFormat(xnr, xdate, DBInfos)
+        If connector.SetEntry(DBInfos, xnr, xrgnumber) = False Then Return ""
+        Return xrgnumber
     End Function
 
     Friend Enum globadbtype

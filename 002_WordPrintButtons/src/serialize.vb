@@ -237,11 +237,11 @@ Module serialize
 
         Select Case UserSettings.Settings.SETLANGUAGE
             Case "de"
-                LoadtoSettings.mygeneralsett.UILanguage = languages.xgerman
+                LoadtoSettings.mygeneralsett.UILanguage = Settingsm.languages.xgerman
             Case "en"
-                LoadtoSettings.mygeneralsett.UILanguage = languages.xenglish
+                LoadtoSettings.mygeneralsett.UILanguage = Settingsm.languages.xenglish
             Case "nl"
-                LoadtoSettings.mygeneralsett.UILanguage = languages.xdutch
+                LoadtoSettings.mygeneralsett.UILanguage = Settingsm.languages.xdutch
         End Select
         If UserSettings.Settings.BUTTON_STANDARD_Set_Caption Then
             LoadtoSettings.StandPrintButtonBez = UserSettings.Settings.BUTTON_STANDARD_CAPTION
