@@ -45,25 +45,25 @@ Namespace miscprintpages
     ''' over text, form data only.
     ''' </summary>
     Friend Enum booleanvals
-        [false] = 0
-        [true] = 1
-        histrue = 2
-        shistrue = 3
-        automatic = 4
-        ifneeded = 5
-        color19 = 6
-        BackAutomatic = 7
-        daq = 8
-        default60 = 9
-        high100 = 10
-        print150fast = 11
-        print150best = 12
-        print600fast = 13
-        print600best = 14
-        print1200fastest = 15
-        print1200balanced = 16
-        printer300 = 17
-        printer600 = 18
+        [false] = 1
+        [true] = 2
+        histrue = 3
+        shistrue = 4
+        automatic = 5
+        ifneeded = 6
+        color19 = 7
+        BackAutomatic = 8
+        daq = 9
+        default60 = 10
+        high100 = 11
+        print150fast = 12
+        print150best = 13
+        print600fast = 14
+        print600best = 15
+        print1200fastest = 16
+        print1200balanced = 17
+        printer300 = 18
+        printer600 = 19
     End Enum
 
 End Namespace

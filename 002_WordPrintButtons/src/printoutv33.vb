@@ -31,6 +31,8 @@ Public Class printoutv33
         Dim doc As mydoc = Nothing
         Dim canedit As Boolean = False
         Dim done As Boolean = False
+        Dim queue As PrintQueue = Nothing
+        Dim oldticket As PrintTicket = Nothing
         Try
             butt = mysettings.WorkButtons(tag - 1)
             If wordapp.ActiveDocument Is Nothing Then Exit Sub
@@ -68,6 +70,11 @@ Public Class printoutv33
                 Case printaktion.RunMakro, printaktion.InsertStempel
                     ' Only the macros run, or only the stamps are placed.
                 Case Else
+                    If butt.PName_Butt <> "" Then queue = jrticket.GetLokalOrnetQueue(butt.PName_Butt)
+                    If queue IsNot Nothing Then
+                        oldticket = queue.UserPrintTicket
+                        queue.UserPrintTicket = buildticket(butt, oldticket)
+                    End If
                     doprint(butt, doc.ActDoc, canedit)
             End Select
 
@@ -86,6 +93,7 @@ Public Class printoutv33
                         Stempel.FusKopfzeilenAusblenden(doc.ActDoc, headeroption(butt.HeaderFooter.HeaderOption, HeaderFooteroptionen.VisibleAfterPrint, Stempel.KopfFusszeilenoptionen.ZeileEin),
                                                         headeroption(butt.HeaderFooter.FooterOption, HeaderFooteroptionen.VisibleAfterPrint, Stempel.KopfFusszeilenoptionen.ZeileEin))
                     End If
+                    If queue IsNot Nothing Then restoreticket(butt, queue, oldticket)
                     doc.reprotectdoc()
                     doc.dispose()
                 End If
@@ -105,10 +113,11 @@ Public Class printoutv33
     ''' <summary>True when the button has no password, or the user gives it.</summary>
     Private Function passwordok(ByVal butt As Settingsm.WPButton) As Boolean
         If Not butt.passwordactiv Then Return True
-        Dim box As New MyInputBox(Getlangtext(501), "", Getlangtext(500), True, True, True, 1, 32767, "")
-        box.ShowDialog()
-        If Not box.Canceled AndAlso box.TextInput.Trim = butt.password Then Return True
-        If Not box.Canceled Then MsgBox(Getlangtext(503), MsgBoxStyle.Exclamation)
+        Using box As New MyInputBox(Getlangtext(501), "", Getlangtext(500), True, True, True, 1, 32767, "")
+            box.ShowDialog()
+            If Not box.Canceled AndAlso box.TextInput.Trim = butt.password Then Return True
+            If Not box.Canceled Then MsgBox(Getlangtext(503), MsgBoxStyle.Exclamation)
+        End Using
         mylog.AddLogData("DoButtonAktion:", butt.OCaption_Butt & " " & Getlangtext(503), False)
         Return False
     End Function
@@ -241,25 +250,16 @@ Public Class printoutv33
 
 #Region "Printing"
     ''' <summary>
-    ''' The print actions: on the button's printer with its print ticket, trays and print options,
-    ''' which are all set back afterwards (the ticket as RestoreTicket says).
+    ''' The print actions: on the button's printer with its trays and print options, which are set
+    ''' back afterwards.
     ''' </summary>
     Private Sub doprint(ByVal butt As Settingsm.WPButton, ByVal doc As Word.Document, ByVal canedit As Boolean)
         Dim oldprinter As String = wordapp.ActivePrinter
-        Dim queue As PrintQueue = Nothing
-        Dim oldticket As PrintTicket = Nothing
         Dim oldtrays() As Word.WdPaperTray = {doc.PageSetup.FirstPageTray, doc.PageSetup.OtherPagesTray}
         Dim oldoptions(19) As Object
         Dim settrays As Boolean = canedit And butt.settrays
         Try
-            If butt.PName_Butt <> "" Then
-                queue = jrticket.GetLokalOrnetQueue(butt.PName_Butt)
-                If queue IsNot Nothing Then
-                    oldticket = queue.UserPrintTicket
-                    queue.UserPrintTicket = buildticket(butt, oldticket)
-                End If
-                wordapp.ActivePrinter = butt.PName_Butt
-            End If
+            If butt.PName_Butt <> "" Then wordapp.ActivePrinter = butt.PName_Butt
             For i As Integer = 1 To 19
                 Dim value As Object = Nothing
                 If butt.DruckOptionen(i) <> optionstate.isundefined Then value = (butt.DruckOptionen(i) = optionstate.istrue)
@@ -297,20 +297,6 @@ Public Class printoutv33
                     doc.PageSetup.FirstPageTray = oldtrays(0)
                     doc.PageSetup.OtherPagesTray = oldtrays(1)
                 End If
-                If queue IsNot Nothing Then
-                    Select Case butt.Ticket.RestoreTicket
-                        Case Tickettype.Tdefault
-                            queue.UserPrintTicket = New PrintTicket
-                        Case Tickettype.Tdefined
-                            If butt.Ticket.RestorePrintTicket IsNot Nothing And butt.Ticket.TicketNamerest = butt.PName_Butt Then
-                                queue.UserPrintTicket = butt.Ticket.RestorePrintTicket
-                            Else
-                                queue.UserPrintTicket = oldticket
-                            End If
-                        Case Else
-                            queue.UserPrintTicket = oldticket
-                    End Select
-                End If
                 If wordapp.ActivePrinter <> oldprinter Then wordapp.ActivePrinter = oldprinter
             Catch ex As Exception
                 mylog.AddLogData("Print restore:", ex.Message, True)
@@ -337,6 +323,22 @@ Public Class printoutv33
         If butt.OVT_Stapling <> Stapling.Unknown Then t.Stapling = butt.OVT_Stapling
         Return t
     End Function
+
+    ''' <summary>The ticket after the print: an empty one (Tdefault), the button's own (Tdefined), or the one before.</summary>
+    Private Sub restoreticket(ByVal butt As Settingsm.WPButton, ByVal queue As PrintQueue, ByVal oldticket As PrintTicket)
+        Select Case butt.Ticket.RestoreTicket
+            Case Tickettype.Tdefault
+                queue.UserPrintTicket = New PrintTicket
+            Case Tickettype.Tdefined
+                If butt.Ticket.RestorePrintTicket IsNot Nothing And butt.Ticket.TicketNamerest = butt.PName_Butt Then
+                    queue.UserPrintTicket = butt.Ticket.RestorePrintTicket
+                Else
+                    queue.UserPrintTicket = oldticket
+                End If
+            Case Else
+                queue.UserPrintTicket = oldticket
+        End Select
+    End Sub
 
     ''' <summary>
     ''' Prints the button's pages, copies, odd or even pages, collation and pages per sheet. A document
@@ -445,9 +447,10 @@ Public Class printoutv33
     Private Function filenamepart(ByVal part As Integer, ByVal doc As Word.Document) As String
         Select Case part
             Case 2
-                Dim box As New MyInputBox(Getlangtext(1052), "", Getlangtext(1050), False, True, True, 1, 255, "")
-                box.ShowDialog()
-                Return If(box.Canceled, "", box.TextInput.Trim)
+                Using box As New MyInputBox(Getlangtext(1052), "", Getlangtext(1050), False, True, True, 1, 255, "")
+                    box.ShowDialog()
+                    Return If(box.Canceled, "", box.TextInput.Trim)
+                End Using
             Case 3
                 Return Path.GetFileNameWithoutExtension(doc.Name)
             Case 4

@@ -235,6 +235,7 @@ Public Class CoreTests
         Assert.InRange(turned.Height, flat.Width - 1, flat.Width + 1)
         Assert.Contains(Enumerable.Range(0, turned.Height \ 4), Function(y) turned.GetPixel(turned.Width \ 2, y).ToArgb = Color.Red.ToArgb)
         Assert.True(System.IO.File.Exists(serialize.mysettings.getstamppath(st)))
+        System.IO.File.Delete(serialize.mysettings.getstamppath(st))
     End Sub
 
 #Region "Print tickets"

@@ -101,6 +101,7 @@ Public Class HandlerTests
         Assert.Equal("Renamed", s.WorkButtons.First(Function(b) b.SourceID = 2).OCaption_Butt)
         Assert.Equal(Settingsm.languages.xenglish, s.mygeneralsett.UILanguage)
         Assert.True(s.UseSmalToolbar)
+        Assert.DoesNotContain("ERROR", serialize.mylog.GetAllMessageAsString)
     End Sub
 
     <Fact>
@@ -198,6 +199,7 @@ Public Class HandlerTests
         Assert.True(reg.OpenDBInfo())
         Assert.Equal("001", reg.GetNextNumber(Now))
         Assert.False(dlg.btn_creatnummernkreis.Visible)
+        Assert.DoesNotContain("ERROR", serialize.mylog.GetAllMessageAsString)
     End Sub
 
     <Fact>
