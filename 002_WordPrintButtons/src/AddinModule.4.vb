@@ -108,8 +108,8 @@ Partial Public Class AddinModule
         mysettings = New Settingsm
         loadsettings(mysettings.loadavepathb, True)
         ' Records the path the settings were actually loaded from, which may differ from the one
-        ' requested.
-        mysettings.loadavepathb = CurrentSettingsLoadedFrom
+        ' requested. A new install has no file yet (empty path) and keeps the requested one.
+        If CurrentSettingsLoadedFrom <> "" Then mysettings.loadavepathb = CurrentSettingsLoadedFrom
         getregistr()
         ' Custom settings are kept only for advanced registration or for a demo with days left.
         ' Otherwise the defaults apply.

@@ -188,6 +188,7 @@ Partial Friend Class fOptionb
                         SaveFileDialog1.Title = getlangtext(4801)
                         SaveFileDialog1.Filter = getlangtext(4820)
                         SaveFileDialog1.OverwritePrompt = False
+                        If .Con_File_Path <> "" Then SaveFileDialog1.InitialDirectory = System.IO.Path.GetDirectoryName(.Con_File_Path)
                         SaveFileDialog1.FileName = System.IO.Path.GetFileName(.Con_File_Path)
                         If SaveFileDialog1.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
                         .Con_File_Path = SaveFileDialog1.FileName

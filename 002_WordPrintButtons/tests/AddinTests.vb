@@ -31,6 +31,9 @@ Public Class AddinTests
             s.WorkButtons(i).OrderNumber = i + 1
             s.WorkButtons(i).OCaption_Butt = "Print " & (i + 1)
         Next
+        s.WorkButtons(1).PAction = Settingsm.printaktion.Directprint
+        s.WorkButtons(1).PName_Butt = "Office_Laser"
+        s.WorkButtons(1).OCopies_Butt = "2"
         s.WorkButtons(0).Falzmarke.FMAktiv = Settingsm.Falzmarkenoptionen.manualvalue
         s.WorkButtons(0).Falzmarke.fm1_toppos = 87
         s.WorkButtons(0).Falzmarke.fm2_toppos = 192
@@ -100,7 +103,9 @@ Public Class AddinTests
     Public Sub PrintButtonTwoRecordsAPrintJob()
         Dim addin = Start("16.0")
         addin.AdxRibbonButton2.RaiseOnClick()
-        Assert.Contains(app.Recorded, Function(r) r.StartsWith("PrintOut"))
+        Dim job As String = Assert.Single(app.Recorded, Function(r) r.StartsWith("PrintOut"))
+        Assert.Contains("printer=Office_Laser", job)
+        Assert.Contains("copies=2", job)
     End Sub
 
     <Fact>
