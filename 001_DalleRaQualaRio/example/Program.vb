@@ -79,11 +79,7 @@ Public Class ExampleForm
         ' default and "Tray 1".."Tray 4" share the code 257.
         tray.SelectedTray = "257"
 
-        ' Under Mono a list box keeps a whole number of rows of its font; these boxes take their
-        ' height from the style instead.
-        For Each c As ListBox In New ListBox() {cbo, lst, txt, prn, tray}
-            c.IntegralHeight = False
-        Next
+        lst.IntegralHeight = False
         Controls.AddRange(New Control() {cbo, lst, txt, prn, tray})
         ' The first CUPS test queue has trays; otherwise the default printer is chosen.
         Dim first As String = New PrinterSettings().PrinterName

@@ -14,7 +14,6 @@ Friend Module UiHelper
         Dim frm As New Form With {.ClientSize = New Size(700, 500), .StartPosition = FormStartPosition.Manual}
         Dim y As Integer = 10
         For Each c As Control In controls
-            If TypeOf c Is ListBox Then CType(c, ListBox).IntegralHeight = False
             c.SetBounds(10, y, 400, 46)
             y += 60
             frm.Controls.Add(c)

@@ -126,11 +126,6 @@ Partial Public Class AddinModule
         End If
         DalleRa.QualaRio.FluentModule.SetLicensee("YOUR_LICENCE_KEY")
         serialize.loadandbindexternalbuttons()
-        ' When automatic restore is on, Timer1 runs every 15000 ms, which is 15 seconds.
-        If UserSettings.AUTO_RESTORE_OLD_TOOLBAR Then
-            Timer1.Enabled = True
-            Timer1.Interval = 15000
-        End If
     End Sub
 
 

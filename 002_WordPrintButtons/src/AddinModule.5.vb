@@ -519,6 +519,12 @@ Partial Public Class AddinModule
         Else
             AdxCommandBar1.Visible = True
         End If
+        ' Started here, on the host's thread: a timer started in DoWork's thread never ticks.
+        ' When automatic restore is on, Timer1 runs every 15000 ms, which is 15 seconds.
+        If UserSettings.AUTO_RESTORE_OLD_TOOLBAR Then
+            Timer1.Enabled = True
+            Timer1.Interval = 15000
+        End If
 
 
     End Sub

@@ -284,7 +284,8 @@ Partial Friend Class fOptionb
 
         ' All right-hand panels and OutBar2 share this location and size, so they overlap exactly.
         ' OutBar1 spans x 5 to 255, and content starts at x 260, which leaves a 5 px gap. The
-        ' content ends at 260 + 680 = 940, which fits inside the form width of 950 set below.
+        ' content ends at 260 + 680 = 940, which fits inside the form width of 950 set below: cmdOK
+        ' ends at 908, or further where the font scaling has moved it.
         Dim groesse As New Point(680, 580)
         Dim laction As New Point(260, 5)
 
@@ -295,7 +296,7 @@ Partial Friend Class fOptionb
         OutBar2.Size = groesse
 
         btn_passwordprot.Visible = False
-        Me.Width = 950
+        Me.Width = cmdOK.Right + 42
 
         '________________________________________________________________________________
         pnl_logtxt.Location = laction

@@ -21,6 +21,7 @@ Partial Class Combobox
         Me.Font = New Font("Tahoma", 10.0F, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "PrineDor"
         Me.Size = New Size(177, 102)
+        Me.IntegralHeight = False
         Dim newFont As New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Dim newFont2 As New Font("Tahoma", 10.0F, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
         Mystyle = New FluentModule.Myliststyle(Font, newFont, newFont2, FluentModule.Themes.Office2007Silver)

@@ -162,7 +162,7 @@ Public Module FluentModule
     ''' The styles of plain rows, of check/option/three-state rows and of info rows, and the theme
     ''' whose colours createBrush paints.
     ''' </summary>
-    Public Class Myliststyle
+    Public Structure Myliststyle
         Public ListItemStyle As DrawItemStyle
         Public OptionStyle As DrawItemStyle
         Public InfoStyle As DrawItemStyle
@@ -208,7 +208,7 @@ Public Module FluentModule
             InfoStyle.DescrStyle.DrawingFont = DescrFont
             InfoStyle.DescrStyle.TextTop = 3
         End Sub
-    End Class
+    End Structure
 
     Private Function ThemeFontName(ByVal Theme As Themes) As String
         Select Case Theme
@@ -262,7 +262,7 @@ Public Module FluentModule
     ''' </summary>
     Public Function createBrush(ByVal style As Myliststyle, ByVal bounds As Rectangle, ByVal state As drawstate) As Brush
         Dim top As Color, bottom As Color
-        ThemeColors(If(style Is Nothing, Themes.Standart, style.Theme), state, top, bottom)
+        ThemeColors(style.Theme, state, top, bottom)
         MyBrushBasecolor = top
         If bounds.Width <= 0 OrElse bounds.Height <= 0 Then Return New SolidBrush(top)
         Return New LinearGradientBrush(bounds, top, bottom, LinearGradientMode.Vertical)

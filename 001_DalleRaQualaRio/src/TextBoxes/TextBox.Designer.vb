@@ -25,6 +25,7 @@ Partial Class TextBox
         Me.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "JR_Listbox"
         Me.Size = New System.Drawing.Size(177, 102)
+        Me.IntegralHeight = False
 
         Dim ListStyletextboxDescr As Font = New Font("Tahoma", 8.25!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
         Dim Listtheme = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
