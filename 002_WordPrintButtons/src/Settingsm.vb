@@ -422,11 +422,10 @@ Imports Microsoft.Win32
     ''' </summary>
     Public Property CopyedStamp As WPStamp
         Get
-            If _copyedstamp Is Nothing Then Return Nothing
             Return _copyedstamp.Copy
         End Get
         Set(ByVal value As WPStamp)
-            _copyedstamp = If(value Is Nothing, Nothing, value.Copy)
+            _copyedstamp = value.Copy
         End Set
     End Property
 
@@ -459,12 +458,10 @@ Imports Microsoft.Win32
     End Function
 
     Private Shared Function CopyButtons(ByVal buttons() As WPButton) As WPButton()
-        If buttons Is Nothing Then Return Nothing
         Return Array.ConvertAll(buttons, Function(b) b.Copy)
     End Function
 
     Private Shared Function CopyStamps(ByVal stamps() As WPStamp) As WPStamp()
-        If stamps Is Nothing Then Return Nothing
         Return Array.ConvertAll(stamps, Function(s) s.Copy)
     End Function
 
@@ -519,12 +516,10 @@ Imports Microsoft.Win32
     End Function
 
     Private Shared Sub SortButtons(ByVal buttons() As WPButton)
-        If buttons Is Nothing Then Exit Sub
         Array.Sort(buttons, Function(a, b) OrderKey(a.OrderNumber, a.SourceID).CompareTo(OrderKey(b.OrderNumber, b.SourceID)))
     End Sub
 
     Private Shared Sub SortStamps(ByVal stamps() As WPStamp)
-        If stamps Is Nothing Then Exit Sub
         Array.Sort(stamps, Function(a, b) OrderKey(a.OrderNumber, a.SourceID).CompareTo(OrderKey(b.OrderNumber, b.SourceID)))
     End Sub
 
@@ -557,7 +552,6 @@ Imports Microsoft.Win32
             If WorkButtons(i).IsExternalWP Then WorkButtons(i) = New WPButton(WorkButtons(i).SourceID)
             nextorder = Math.Max(nextorder, WorkButtons(i).OrderNumber + 1)
         Next
-        If externalbuttons Is Nothing Then Exit Sub
         For Each ext As WPButton In externalbuttons
             If ext.OrderNumber = 0 Then Continue For
             Dim slot As Integer = Array.FindIndex(WorkButtons, Function(x) x.OrderNumber = 0)
@@ -581,7 +575,7 @@ Imports Microsoft.Win32
             If s.IsExternalWP Then s.ResetToDefault()
             nextorder = Math.Max(nextorder, s.OrderNumber + 1)
         Next
-        If externalstamps Is Nothing OrElse Not UserSettings.ExtButt.USE_WATERMARKS Then Exit Sub
+        If Not UserSettings.ExtButt.USE_WATERMARKS Then Exit Sub
         For Each ext As WPStamp In externalstamps
             If ext.OrderNumber = 0 Then Continue For
             Dim slot As Integer = Array.FindIndex(WorkStamps, Function(s) s.OrderNumber = 0)
@@ -632,6 +626,9 @@ Imports Microsoft.Win32
 #End Region
 
 #Region "Stamp pictures"
+    ''' <summary>The scale of each stamp size (cbo_stampsize keys 0 to 4).</summary>
+    Public Shared ReadOnly stampscales() As Single = {0.5F, 0.75F, 1.0F, 1.5F, 2.0F}
+
     ''' <summary>
     ''' The picture of a stamp. A picture stamp gives its picture file; any other stamp is drawn: its
     ''' text in its font and text colour, scaled by its size, inside a frame in the stamp colour
@@ -647,13 +644,11 @@ Imports Microsoft.Win32
                 End Using
             End If
 
-            Dim scales() As Single = {0.5F, 0.75F, 1.0F, 1.5F, 2.0F}
-            Dim scale As Single = scales(Math.Max(0, Math.Min(4, stamp.stampsize)))
-            Dim text As String = If(stamp.stamptext, "")
+            Dim scale As Single = stampscales(stamp.stampsize)
             Using f As New Font(stamp.stampfont.FontFamily, stamp.stampfont.Size * scale, stamp.stampfont.Style)
                 Dim textsize As SizeF
                 Using probe As New Bitmap(1, 1), pg As Graphics = Graphics.FromImage(probe)
-                    textsize = pg.MeasureString(text, f)
+                    textsize = pg.MeasureString(stamp.stamptext, f)
                 End Using
                 Dim border As Single = Math.Max(2.0F, f.Size / 8.0F)
                 Dim w As Single = textsize.Width + f.Size
@@ -689,7 +684,7 @@ Imports Microsoft.Win32
                     Using brush As New SolidBrush(stamp.stamptextcolor), sf As New StringFormat
                         sf.Alignment = StringAlignment.Center
                         sf.LineAlignment = StringAlignment.Center
-                        g.DrawString(text, f, brush, rect, sf)
+                        g.DrawString(stamp.stamptext, f, brush, rect, sf)
                     End Using
                 End Using
 

@@ -130,17 +130,12 @@ Friend Class con_mssql
     End Function
 
     ''' <summary>
-    ''' Fills mytable with the numbers drawn, oldest first: all of them for an empty filter, else the
-    ''' one whose guid is filter.
+    ''' Fills mytable with all numbers drawn, oldest first; every caller passes an empty filter.
     ''' </summary>
     Public Function GetDatas(ByVal filter As String, ByVal mytable As DataTable) As Boolean
         Try
             Using con = GetConnection(mydatasource)
-                If filter = "" Then
-                    RunSql(con, mytable, "SELECT * FROM " & Tabelname(mydataTabelname) & " ORDER BY dbid")
-                Else
-                    RunSql(con, mytable, "SELECT * FROM " & Tabelname(mydataTabelname) & " WHERE dbguid = @p0 ORDER BY dbid", filter)
-                End If
+                RunSql(con, mytable, "SELECT * FROM " & Tabelname(mydataTabelname) & " ORDER BY dbid")
             End Using
             Return True
         Catch ex As Exception
@@ -151,19 +146,15 @@ Friend Class con_mssql
 
     ''' <summary>
     ''' firstidfortimespan: StartIDForTimespan is the first id from TimespanFrom to Timespanto (0 for
-    ''' none). lastentryday: dbLastEntryDate is the date of the last number drawn (MinValue for none).
+    ''' none).
     ''' </summary>
     Public Function GetGlobalInfo(ByRef DBInfos As regndb.GlobalInf, ByVal myType As regndb.getinfotypes) As Boolean
         Try
             Using con = GetConnection(mydatasource)
-                Dim x As Object
                 Select Case myType
                     Case regndb.getinfotypes.firstidfortimespan
-                        x = RunSql(con, Nothing, "SELECT MIN(dbid) FROM " & Tabelname(mydataTabelname) & " WHERE dbdate >= @p0 AND dbdate <= @p1", DBInfos.TimespanFrom, DBInfos.Timespanto)
+                        Dim x As Object = RunSql(con, Nothing, "SELECT MIN(dbid) FROM " & Tabelname(mydataTabelname) & " WHERE dbdate >= @p0 AND dbdate <= @p1", DBInfos.TimespanFrom, DBInfos.Timespanto)
                         DBInfos.StartIDForTimespan = If(IsDBNull(x), 0, CLng(x))
-                    Case regndb.getinfotypes.lastentryday
-                        x = RunSql(con, Nothing, "SELECT TOP 1 dbdate FROM " & Tabelname(mydataTabelname) & " ORDER BY dbid DESC")
-                        DBInfos.dbLastEntryDate = If(x Is Nothing, DateTime.MinValue, CDate(x))
                 End Select
             End Using
             Return True

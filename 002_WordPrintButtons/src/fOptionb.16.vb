@@ -126,9 +126,8 @@ Partial Friend Class fOptionb
     ''' <summary>
     ''' Shows in lbl_previewnummernkreis the number that the stamp's register gives next, in its
     ''' format. A register not created yet takes the stamp's settings, as btn_creatnummernkreis
-    ''' stores them, and gives its first number: 1 (0 with Opt_StartnummerO) plus the offset. An
-    ''' existing register has its own settings, and every number drawn in the current time span
-    ''' adds one step, as regndb.GetNextNumber counts.
+    ''' stores them, and gives its first number. An existing register has its own settings, and
+    ''' every number drawn in the current time span adds one step (regndb.GetNumberAfterSteps).
     ''' </summary>
     Private Sub Nummernkreis_Dopreview()
         Try
@@ -139,13 +138,7 @@ Partial Friend Class fOptionb
                 Else
                     nrdb = New regndb(System.IO.Path.GetFileNameWithoutExtension(.Con_File_Path), System.IO.Path.GetDirectoryName(.Con_File_Path), regndb.dbtype.filebasedSqlLite)
                 End If
-                nrdb.DBInfos.dbtype = .NK_Typ
-                nrdb.DBInfos.RGnFormat = .NK_Format
-                nrdb.DBInfos.dbOffsetnr = .Opt_Offsetwert
-                nrdb.DBInfos.dbIncrementStep = .Opt_Schrittweite
-                nrdb.DBInfos.dboptions = regndb.globadboptions.nodefs
-                If .Opt_StartnummerO Then nrdb.DBInfos.dboptions = nrdb.DBInfos.dboptions Or regndb.globadboptions.ZeroBasedNumbers
-                If .Opt_OffsetOneTime Then nrdb.DBInfos.dboptions = nrdb.DBInfos.dboptions Or regndb.globadboptions.OffsetOnlyFirstTimerange
+                SetRegisterSettings(nrdb)
                 nrdb.DBInfos.dbcreateddate = Now
 
                 Dim exists As Boolean = .Con_Type <> 0 AndAlso nrdb.DB_Exists AndAlso nrdb.OpenDBInfo AndAlso nrdb.GetDatas("")
@@ -161,14 +154,7 @@ Partial Friend Class fOptionb
                     Next
                 End If
 
-                Dim nr As Long = 1
-                If (nrdb.DBInfos.dboptions And regndb.globadboptions.ZeroBasedNumbers) <> 0 Then nr = 0
-                If (nrdb.DBInfos.dboptions And regndb.globadboptions.OffsetOnlyFirstTimerange) = 0 Or
-                    (nrdb.DBInfos.dbcreateddate >= nrdb.DBInfos.TimespanFrom And nrdb.DBInfos.dbcreateddate <= nrdb.DBInfos.Timespanto) Then
-                    nr = nr + nrdb.DBInfos.dbOffsetnr
-                End If
-                nr = nr + drawn * nrdb.DBInfos.dbIncrementStep
-                lbl_previewnummernkreis.Text = nrdb.GetRgInFormatPreview(nr, Now)
+                lbl_previewnummernkreis.Text = nrdb.GetRgInFormatPreview(nrdb.GetNumberAfterSteps(drawn), Now)
             End With
         Catch ex As Exception
             mylog.AddLogData("Nummernkreis_Dopreview:", "Error " & ex.Message, True)
@@ -243,6 +229,19 @@ Partial Friend Class fOptionb
         End Try
     End Sub
 
+    ''' <summary>The viewed stamp's register settings from the editor: type, format, step, offset and options.</summary>
+    Private Sub SetRegisterSettings(ByVal nrdb As regndb)
+        With mysettings.TempStamps(viewedstamp).Numernkreis
+            nrdb.DBInfos.dbtype = .NK_Typ
+            nrdb.DBInfos.RGnFormat = .NK_Format
+            nrdb.DBInfos.dbOffsetnr = .Opt_Offsetwert
+            nrdb.DBInfos.dbIncrementStep = .Opt_Schrittweite
+            nrdb.DBInfos.dboptions = regndb.globadboptions.nodefs
+            If .Opt_StartnummerO Then nrdb.DBInfos.dboptions = nrdb.DBInfos.dboptions Or regndb.globadboptions.ZeroBasedNumbers
+            If .Opt_OffsetOneTime Then nrdb.DBInfos.dboptions = nrdb.DBInfos.dboptions Or regndb.globadboptions.OffsetOnlyFirstTimerange
+        End With
+    End Sub
+
     ''' <summary>
     ''' Creates the viewed stamp's number register, a SQLite file or a SQL Server table, with the
     ''' type, format, step, offset and options of the editor. Its first OpenDBInfo stores them in the
@@ -271,13 +270,7 @@ Partial Friend Class fOptionb
                 If fehler = "" AndAlso Not nrdb.DB_CreateIfNotExists Then fehler = getlangtext(4806)
                 If fehler = "" AndAlso Not nrdb.DB_CreateTable Then fehler = getlangtext(4807)
                 If fehler = "" Then
-                    nrdb.DBInfos.dbtype = .NK_Typ
-                    nrdb.DBInfos.RGnFormat = .NK_Format
-                    nrdb.DBInfos.dbOffsetnr = .Opt_Offsetwert
-                    nrdb.DBInfos.dbIncrementStep = .Opt_Schrittweite
-                    nrdb.DBInfos.dboptions = regndb.globadboptions.nodefs
-                    If .Opt_StartnummerO Then nrdb.DBInfos.dboptions = nrdb.DBInfos.dboptions Or regndb.globadboptions.ZeroBasedNumbers
-                    If .Opt_OffsetOneTime Then nrdb.DBInfos.dboptions = nrdb.DBInfos.dboptions Or regndb.globadboptions.OffsetOnlyFirstTimerange
+                    SetRegisterSettings(nrdb)
                     If Not nrdb.OpenDBInfo Then fehler = getlangtext(4808)
                 End If
             End With

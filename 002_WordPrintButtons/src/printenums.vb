@@ -38,11 +38,12 @@ End Namespace
 Namespace miscprintpages
 
     ''' <summary>
-    ''' Word's print options in the order of cbo_printoptions (texts 4100-4106, 4130-4139,
-    ''' 4160-4161): drawings, background colours, properties, hidden text, update fields, update
-    ''' links, error messages, draft, background printing, reverse order, XML tags, field codes,
-    ''' tracked-change fields, duplex front, duplex back, A4/Letter scaling, comments, PostScript
-    ''' over text, form data only.
+    ''' Word's print options, the keys of cbo_printoptions and the indexes of DruckOptionen as
+    ''' fOptionb.12.vb stores them: 1 to 6 drawings, background colours, properties, hidden text,
+    ''' update fields, update links (texts 4100-4105); 7 to 16 draft, background printing, reverse
+    ''' order, XML tags, field codes, tracked-change fields, duplex front, duplex back, A4/Letter
+    ''' scaling, comments (4130-4139); 17 and 18 PostScript over text, form data only (4160-4161);
+    ''' 19 error messages (4106).
     ''' </summary>
     Friend Enum booleanvals
         [false] = 1
@@ -51,19 +52,19 @@ Namespace miscprintpages
         shistrue = 4
         automatic = 5
         ifneeded = 6
-        color19 = 7
-        BackAutomatic = 8
-        daq = 9
-        default60 = 10
-        high100 = 11
-        print150fast = 12
-        print150best = 13
-        print600fast = 14
-        print600best = 15
-        print1200fastest = 16
-        print1200balanced = 17
-        printer300 = 18
-        printer600 = 19
+        color19 = 19
+        BackAutomatic = 7
+        daq = 8
+        default60 = 9
+        high100 = 10
+        print150fast = 11
+        print150best = 12
+        print600fast = 13
+        print600best = 14
+        print1200fastest = 15
+        print1200balanced = 16
+        printer300 = 17
+        printer600 = 18
     End Enum
 
 End Namespace

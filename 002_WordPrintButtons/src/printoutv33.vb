@@ -190,7 +190,6 @@ Public Class printoutv33
 
         Dim ps As Word.PageSetup = doc.PageSetup
         Dim mm As Single = 72.0F / 25.4F
-        Dim scales() As Single = {0.5F, 0.75F, 1.0F, 1.5F, 2.0F}
         Dim pages As Integer = doc.ComputeStatistics(Word.WdStatistic.wdStatisticPages)
         Dim sel As Object = CObj(doc).Selection
         For p As Integer = 1 To pages
@@ -201,7 +200,7 @@ Public Class printoutv33
             s.AlternativeText = marker
             ' A picture file keeps its own size only with stampsizefix; a drawn stamp has its size already.
             If stamp.stampusepicture And Not stamp.stampsizefix Then
-                Dim f As Single = scales(Math.Max(0, Math.Min(4, stamp.stampsize)))
+                Dim f As Single = Settingsm.stampscales(stamp.stampsize)
                 s.Width = s.Width * f
                 s.Height = s.Height * f
             End If
@@ -348,7 +347,7 @@ Public Class printoutv33
     ''' </summary>
     Private Sub directprint(ByVal butt As Settingsm.WPButton, ByVal doc As Word.Document, ByVal settrays As Boolean)
         Dim copies As Integer = Math.Max(1, CInt(Val(butt.OCopies_Butt)))
-        Dim sheet As Integer = Math.Max(0, Math.Min(5, butt.PDraft))
+        Dim sheet As Integer = butt.PDraft
         Dim zoomwidth, zoomheight As Integer
         If butt.PageZoom.dozoom Then
             ' The paper size is in 1/96 inch, Word takes twips.

@@ -113,11 +113,24 @@ Public Class regndb
         Return GetRgInFormat(rgnr, xdate, DBInfos)
     End Function
     ''' <summary>
+    ''' The number after steps numbers drawn in the time span (TimespanFrom to Timespanto): 1 (0
+    ''' with ZeroBasedNumbers) plus the offset, plus steps times the step. With
+    ''' OffsetOnlyFirstTimerange the offset counts only in the span in which the register was
+    ''' created.
+    ''' </summary>
+    Friend Function GetNumberAfterSteps(ByVal steps As Long) As Long
+        Dim xnr As Long = 1
+        If (DBInfos.dboptions And globadboptions.ZeroBasedNumbers) <> 0 Then xnr = 0
+        If (DBInfos.dboptions And globadboptions.OffsetOnlyFirstTimerange) = 0 Or
+            (DBInfos.dbcreateddate >= DBInfos.TimespanFrom And DBInfos.dbcreateddate <= DBInfos.Timespanto) Then
+            xnr = xnr + DBInfos.dbOffsetnr
+        End If
+        Return xnr + steps * DBInfos.dbIncrementStep
+    End Function
+    ''' <summary>
     ''' Draws the next number on xdate from the opened register (OpenDBInfo), stores it and returns
     ''' it in RGnFormat; "" when it could not be stored. An entry is added first: its id, counted
-    ''' from the first id of xdate's time span, is the number of steps. The first number of a span
-    ''' is 1 (0 with ZeroBasedNumbers) plus the offset; with OffsetOnlyFirstTimerange the offset
-    ''' counts only in the span in which the register was created.
+    ''' from the first id of xdate's time span, is the number of steps.
     ''' </summary>
     Friend Function GetNextNumber(ByVal xdate As DateTime) As String
         If reFormate Is Nothing Then CreateFormats()
@@ -130,14 +143,7 @@ Public Class regndb
         If connector.NewEntry(DBInfos, UserName) = False Then Return ""
         If GetGlobalInfo(getinfotypes.firstidfortimespan) = False Then Return ""
 
-        Dim xnr As Long = 1
-        If (DBInfos.dboptions And globadboptions.ZeroBasedNumbers) <> 0 Then xnr = 0
-        If (DBInfos.dboptions And globadboptions.OffsetOnlyFirstTimerange) = 0 Or
-            (DBInfos.dbcreateddate >= DBInfos.TimespanFrom And DBInfos.dbcreateddate <= DBInfos.Timespanto) Then
-            xnr = xnr + DBInfos.dbOffsetnr
-        End If
-        xnr = xnr + (DBInfos.GetGuidID.dbid - DBInfos.StartIDForTimespan) * DBInfos.dbIncrementStep
-
+        Dim xnr As Long = GetNumberAfterSteps(DBInfos.GetGuidID.dbid - DBInfos.StartIDForTimespan)
         Dim xrgnumber As String = GetRgInFormat(xnr, xdate, DBInfos)
         If connector.SetEntry(DBInfos, xnr, xrgnumber) = False Then Return ""
         Return xrgnumber

@@ -49,41 +49,6 @@ Public Class AddinTests
         Return addin
     End Function
 
-    Private Shared Sub WaitFor(done As Func(Of Boolean))
-        Dim until As Date = Now.AddSeconds(60)
-        While Not done() And Now < until
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-        Assert.True(done())
-    End Sub
-
-    ''' <summary>Runs action while a timer answers the dialogs it opens: text into an input box, then the first
-    ''' button named in buttons. Gives the window titles seen, with the type of each window.</summary>
-    Private Shared Function Answering(action As Action, text As String, ParamArray buttons As String()) As List(Of String)
-        Dim seen As New List(Of String)
-        Using t As New Windows.Forms.Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                       seen.Add(f.GetType().Name & ": " & f.Text)
-                                       Dim all = AllControls(f)
-                                       For Each box In all.OfType(Of TextBox)()
-                                           box.Text = text
-                                       Next
-                                       Dim b = all.OfType(Of Button).FirstOrDefault(Function(x) buttons.Contains(x.Text))
-                                       If b IsNot Nothing Then b.PerformClick() Else f.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            action()
-        End Using
-        Return seen
-    End Function
-
-    Private Shared Function AllControls(c As Control) As List(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x))).ToList()
-    End Function
-
     <Fact>
     Public Sub StartShowsFivePrintButtonsWithTheirCaptions()
         Dim addin = Start("16.0")

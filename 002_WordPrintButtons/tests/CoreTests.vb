@@ -176,30 +176,6 @@ Public Class CoreTests
         Assert.Equal("Invoice", loaded.WorkButtons(0).OCaption_Butt)
     End Sub
 
-    <Fact>
-    Public Sub DialogEdits_ReachTheWorkButtonsOnlyWhenSaved()
-        Use(serialize.mysettings.WorkButtons(0), 1, "Work")
-        serialize.mysettings.CreateTempButtons(True)
-        serialize.mysettings.TempButtons(0).OCaption_Butt = "Edited"
-        serialize.mysettings.TempButtons(0).pdfsettings.SaveAs_exportpath = "C:\out"
-        Assert.Equal("Work", serialize.mysettings.WorkButtons(0).OCaption_Butt)
-        Assert.Equal("", serialize.mysettings.WorkButtons(0).pdfsettings.SaveAs_exportpath)
-
-        Assert.True(serialize.streamtofile(F("my.wpb"), serialize.mysettings, False))
-        Assert.Equal("Edited", serialize.mysettings.WorkButtons(0).OCaption_Butt)
-    End Sub
-
-    <Fact>
-    Public Sub PastedStamp_IsACopyNotTheCopiedStamp()
-        Dim s As Settingsm = serialize.mysettings
-        s.CreateTempStamps(True, False)
-        s.TempStamps(0).stampname = "A"
-        s.CopyedStamp = s.TempStamps(0)
-        s.TempStamps(1) = s.CopyedStamp
-        s.TempStamps(1).SourceID = 99
-        Assert.Equal(1, s.TempStamps(0).SourceID)
-        Assert.Equal("A", s.TempStamps(1).stampname)
-    End Sub
 #End Region
 
     <Fact>

@@ -70,15 +70,6 @@ Public Class DialogTests
         End While
     End Sub
 
-    Private Shared Sub WaitFor(done As Func(Of Boolean))
-        Dim until As Date = Now.AddSeconds(30)
-        While Not done() And Now < until
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-        Assert.True(done())
-    End Sub
-
     Private Function Run(name As String, ParamArray args() As Object) As Object
         Return GetType(fOptionb).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, args)
     End Function

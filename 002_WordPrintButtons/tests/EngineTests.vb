@@ -64,28 +64,6 @@ Public Class EngineTests
         Return doc.Shapes.Where(Function(s) s.Type = MsoShapeType.msoPicture And s.AlternativeText = alt).ToList()
     End Function
 
-    ''' <summary>Runs action while a timer answers its dialogs: text into the text boxes, then a click on the button
-    ''' named button (or closing the window). Gives the type and title of each dialog seen.</summary>
-    Private Shared Function Answering(action As Action, text As String, button As String) As List(Of String)
-        Dim seen As New List(Of String)
-        Using t As New Windows.Forms.Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                       seen.Add(f.GetType().Name & ": " & f.Text)
-                                       Dim b As Button = Nothing
-                                       For Each c As Control In f.Controls
-                                           If TypeOf c Is TextBox Then c.Text = text
-                                           If TypeOf c Is Button AndAlso c.Text = button Then b = CType(c, Button)
-                                       Next
-                                       If b IsNot Nothing Then b.PerformClick() Else f.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            action()
-        End Using
-        Return seen
-    End Function
-
     <Fact>
     Public Sub DirectPrint_RecordsPrinterTraysCopiesAndRange_AndSetsThemBack()
         butt.settrays = True

@@ -52,32 +52,6 @@ Public Class HandlerTests
         box.CBItemStatechanged(box.GetItemByKey(key))
     End Sub
 
-    ''' <summary>Runs action while a timer answers each dialog it opens: text into its text boxes, then the
-    ''' button captioned answer. Gives the dialogs' titles.</summary>
-    Private Shared Function Answering(action As Action, text As String, answer As String) As List(Of String)
-        Dim seen As New List(Of String)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                       seen.Add(f.Text)
-                                       Dim all = AllControls(f)
-                                       For Each box In all.OfType(Of TextBox)()
-                                           box.Text = text
-                                       Next
-                                       Dim b = all.OfType(Of Button).FirstOrDefault(Function(x) x.Text.Replace("&", "") = answer)
-                                       If b IsNot Nothing Then b.PerformClick() Else f.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            action()
-        End Using
-        Return seen
-    End Function
-
-    Private Shared Function AllControls(c As Control) As List(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x))).ToList()
-    End Function
-
     Private Function Saved() As Settingsm
         Dim s As Settingsm = Nothing
         serialize.streamfromfile_without_xml_overwrite(settingsfile, s)
@@ -109,10 +83,13 @@ Public Class HandlerTests
         Open()
         Pick(2)
         dlg.txtCaption.Text = "Renamed"
+        ' A nested part of the temp button, as the editor's pages write them.
+        serialize.mysettings.TempButtons.First(Function(b) b.SourceID = 2).pdfsettings.SaveAs_exportpath = "C:\out"
         dlg.cmdAbort.PerformClick()
         Assert.True(dlg.IsDisposed)
         Assert.False(File.Exists(settingsfile))
         Assert.Equal("Print 2", serialize.mysettings.WorkButtons(1).OCaption_Butt)
+        Assert.Equal("", serialize.mysettings.WorkButtons(1).pdfsettings.SaveAs_exportpath)
     End Sub
 
     <Fact>

@@ -96,26 +96,6 @@ Public Class RegndbTests
     End Sub
 
     <Fact>
-    Public Sub NextNumber_Draws1Then2AndStoresThem()
-        NewRegister("Rechnung", regndb.globadbtype.continuenumber, "<N_01_0>")
-        Dim reg As New regndb("Rechnung", dir, regndb.dbtype.filebasedSqlLite)
-        Assert.True(reg.OpenDBInfo())
-        Assert.Equal("1", reg.GetNextNumber(Now))
-        reg = New regndb("Rechnung", dir, regndb.dbtype.filebasedSqlLite)
-        Assert.True(reg.OpenDBInfo())
-        Assert.Equal("2", reg.GetNextNumber(Now))
-
-        Assert.True(reg.GetDatas(""))
-        Assert.Equal(2, reg.mydatatable.Rows.Count)
-        Assert.Equal("2", CStr(reg.mydatatable.Rows(1)("rgnumber")))
-        Assert.Equal(CLng(regndb.rgstatus.verwendet), CLng(reg.mydatatable.Rows(1)("status")))
-        Assert.True(reg.GetDatas(reg.DBInfos.GetGuidID.dbguid))
-        Assert.Equal(2L, CLng(reg.mydatatable.Rows(0)("rgnr")))
-        Assert.True(reg.GetGlobalInfo(regndb.getinfotypes.lastentryday))
-        Assert.Equal(reg.DBInfos.GetGuidID.dbdate.ToString("s"), reg.DBInfos.dbLastEntryDate.ToString("s"))
-    End Sub
-
-    <Fact>
     Public Sub NextNumber_RestartsEachPeriod_WithTheOffsetOnlyInTheFirst()
         Dim reg = NewRegister("Tag", regndb.globadbtype.numberperdays, "<N_01_0>", regndb.globadboptions.OffsetOnlyFirstTimerange, 10, 5)
         Assert.Equal("11", reg.GetNextNumber(Now))

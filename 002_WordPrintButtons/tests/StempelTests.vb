@@ -99,24 +99,6 @@ Public Class StempelTests
     End Sub
 
     <Fact>
-    Public Sub FoldMarks_InEveryHeader_WithTwoLinesBehindText()
-        doc.Sections.Add()
-
-        Stempel.loloeInsertFalzmarkeFalzmarke(doc, False)
-        Assert.All(doc.Sections.SelectMany(Function(s) s.Headers), Sub(h) Assert.Equal(0, h.Shapes.Count))
-
-        Stempel.loloeInsertFalzmarkeFalzmarke(doc, True)
-        Assert.All(doc.Sections.SelectMany(Function(s) s.Headers),
-            Sub(h)
-                Dim mark As Word.Shape = Assert.Single(h.Shapes)
-                Assert.Equal(MsoShapeType.msoCanvas, mark.Type)
-                Assert.Equal("#fmo#", mark.AlternativeText)
-                Assert.Equal(Word.WdWrapType.wdWrapBehind, mark.WrapFormat.Type)
-                Assert.Equal({1.0F, 500.0F}, mark.CanvasItems.Select(Function(l) l.Top))
-            End Sub)
-    End Sub
-
-    <Fact>
     Public Sub FoldMarks_InBody_OnePerPage_ThenRemoved()
         doc.PageCount = 3
         Dim stamp = Pic(doc.Shapes, "#st#A")

@@ -1,6 +1,6 @@
 ' A plain stand-in for the outside OutBar control (an Outlook-style bar), written from the calls of the
 ' options dialog (fOptionb). It draws the group headers, opens one group at a time and lists the menu
-' items of the open group. Group numbers (Group, GroupStartUp, the Index of the events) count from 1.
+' items of the open group. Group numbers (Group, GroupStartUp, the Index of GroupClick) count from 1.
 Partial Public Class OutBar
     Inherits Control
 
@@ -16,37 +16,19 @@ Partial Public Class OutBar
 
     Public ReadOnly Property GroupItems As GroupItemCollection
 
-    Public Property BackColorFrom As Color
-    Public Property BackColorTo As Color
-    Public Property GroupDownColorFrom As Color
-    Public Property GroupDownColorTo As Color
-    Public Property GroupBorderColor As Color
+    ' The bar's own colours.
+    Public Property BackColorFrom As Color = Color.FromArgb(227, 239, 255)
+    Public Property BackColorTo As Color = Color.FromArgb(173, 209, 255)
+    Public Property GroupDownColorFrom As Color = Color.FromArgb(255, 217, 170)
+    Public Property GroupDownColorTo As Color = Color.FromArgb(255, 187, 110)
+    Public Property GroupBorderColor As Color = Color.FromArgb(101, 147, 207)
+    ''' <summary>The dialog only sets it False: the colours stay as set.</summary>
+    Public Property LoadDefaults As Boolean
 
     Public Sub New()
         GroupItems = New GroupItemCollection(Me)
         SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint, True)
-        LoadDefaults = True
     End Sub
-
-    ''' <summary>True puts back the bar's own colours and group font.</summary>
-    Public Property LoadDefaults As Boolean
-        Get
-            Return _loadDefaults
-        End Get
-        Set(value As Boolean)
-            _loadDefaults = value
-            If value Then
-                BackColorFrom = Color.FromArgb(227, 239, 255)
-                BackColorTo = Color.FromArgb(173, 209, 255)
-                GroupDownColorFrom = Color.FromArgb(255, 217, 170)
-                GroupDownColorTo = Color.FromArgb(255, 187, 110)
-                GroupBorderColor = Color.FromArgb(101, 147, 207)
-                _groupFont = Nothing
-                Invalidate()
-            End If
-        End Set
-    End Property
-    Private _loadDefaults As Boolean
 
     ''' <summary>The open group, from 1; 0 or a number beyond the groups leaves every group shut.</summary>
     Public Property Group As Integer

@@ -18,11 +18,9 @@ Partial Public Class OutBar
     Public Class ItemClickEventArgs
         Inherits EventArgs
         Public ReadOnly Property Key As String
-        ''' <summary>The item's number in its group, from 1.</summary>
-        Public ReadOnly Property Index As Integer
+        ''' <summary>index, the item's number in its group from 1, is read by no handler.</summary>
         Public Sub New(key As String, index As Integer)
             Me.Key = key
-            Me.Index = index
         End Sub
     End Class
 
@@ -45,13 +43,13 @@ Partial Public Class OutBar
     End Class
 
     Public Class GroupItem
+        ''' <summary>0, the default, is a group of icons.</summary>
         Public Enum GroupStyle
-            Icons
-            Menu
+            Menu = 1
         End Enum
+        ''' <summary>0, the default, shows large icons.</summary>
         Public Enum DisplayStyle
-            LargeIcon
-            SmallIcon
+            SmallIcon = 1
         End Enum
 
         Friend Owner As OutBar

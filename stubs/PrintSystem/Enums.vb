@@ -57,11 +57,6 @@ Public Enum PageMediaSizeName
     NorthAmericaMonarchEnvelope
 End Enum
 
-<Flags()>
 Public Enum EnumeratedPrintQueueTypes
-    Queued = 1
-    DirectPrinting = 2
-    [Shared] = 8
     Connections = 16
-    Local = 64
 End Enum

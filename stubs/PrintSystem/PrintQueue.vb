@@ -5,24 +5,18 @@ Imports System.Collections.Generic
 Imports System.Collections.ObjectModel
 Imports System.Drawing.Printing
 
-Public Class PrintServer
-    Public Property Name As String = ""
-End Class
-
+' System.Drawing.Printing names no port, driver or location of a queue: they stay empty, and of the states
+' only an unusable queue (in error, offline) is known.
 Public Class PrintPort
-    Public Property Name As String = ""
+    Public ReadOnly Property Name As String = ""
 End Class
 
 Public Class PrintDriver
-    Public Property Name As String = ""
+    Public ReadOnly Property Name As String = ""
 End Class
 
 Public Class LocalPrintServer
-    Inherits PrintServer
-
-    Public Sub New()
-        Name = Environment.MachineName
-    End Sub
+    Public ReadOnly Property Name As String = Environment.MachineName
 
     ''' <summary>
     ''' Throws for a name that is no installed printer, as the Windows print system does.
@@ -35,7 +29,11 @@ Public Class LocalPrintServer
     End Function
 
     Public Function GetPrintQueues() As PrintQueueCollection
-        Return GetPrintQueues({EnumeratedPrintQueueTypes.Local})
+        Dim list As New List(Of PrintQueue)
+        For Each p As String In PrinterSettings.InstalledPrinters
+            list.Add(New PrintQueue(Me, p))
+        Next
+        Return New PrintQueueCollection(list)
     End Function
 
     ''' <summary>
@@ -43,17 +41,8 @@ Public Class LocalPrintServer
     ''' connections, so Connections alone gives an empty collection.
     ''' </summary>
     Public Function GetPrintQueues(enumerationFlag As EnumeratedPrintQueueTypes()) As PrintQueueCollection
-        Dim flags As EnumeratedPrintQueueTypes = 0
-        For Each f As EnumeratedPrintQueueTypes In enumerationFlag
-            flags = flags Or f
-        Next
-        Dim list As New List(Of PrintQueue)
-        If flags = 0 OrElse (flags And Not EnumeratedPrintQueueTypes.Connections) <> 0 Then
-            For Each p As String In PrinterSettings.InstalledPrinters
-                list.Add(New PrintQueue(Me, p))
-            Next
-        End If
-        Return New PrintQueueCollection(list)
+        If enumerationFlag.All(Function(f) f = EnumeratedPrintQueueTypes.Connections) Then Return New PrintQueueCollection(New List(Of PrintQueue))
+        Return GetPrintQueues()
     End Function
 End Class
 
@@ -83,22 +72,19 @@ Public Class PrintQueue
 
     Private ReadOnly _settings As PrinterSettings
 
-    Friend Sub New(server As PrintServer, queueName As String)
+    Friend Sub New(server As LocalPrintServer, queueName As String)
         _settings = New PrinterSettings()
         _settings.PrinterName = queueName
         FullName = queueName
-        Name = queueName
         HostingPrintServer = server
         QueuePort = New PrintPort()
         QueueDriver = New PrintDriver()
-        ' An unusable queue is reported as being in error and offline.
         IsInError = Not _settings.IsValid
         IsOffline = Not _settings.IsValid
     End Sub
 
     Public ReadOnly Property FullName As String
-    Public ReadOnly Property Name As String
-    Public ReadOnly Property HostingPrintServer As PrintServer
+    Public ReadOnly Property HostingPrintServer As LocalPrintServer
     Public ReadOnly Property QueuePort As PrintPort
     Public ReadOnly Property QueueDriver As PrintDriver
     Public ReadOnly Property Location As String = ""

@@ -4,7 +4,7 @@
 ' macro runs) is written as a line to Recorded, where a host window and tests read it.
 Imports System.Collections.Generic
 
-Public Class _Application
+Partial Public Class _Application
     ''' <summary>Word's version as Word gives it, e.g. "16.0"; a host sets "11.0" for Word 2003.</summary>
     Public Version As String = "16.0"
     Public ScreenUpdating As Boolean = True
@@ -39,10 +39,9 @@ Public Class Documents
         Me.app = app
     End Sub
 
-    ''' <summary>A new, empty document of one page and one section, based on Template ("Normal.dotm" if none).</summary>
-    Public Function Add(Optional Template As Object = Nothing) As Document
-        Dim templ As String = If(Template Is Nothing, "Normal.dotm", IO.Path.GetFileName(CStr(Template)))
-        Active = New Document(app, "Document" & (Items.Count + 1), templ)
+    ''' <summary>A new, empty document of one page and one section, based on Normal.dotm.</summary>
+    Public Function Add() As Document
+        Active = New Document(app, "Document" & (Items.Count + 1))
         Items.Add(Active)
         Return Active
     End Function
@@ -68,18 +67,17 @@ End Class
 
 Public Class Dialog
     Private ReadOnly app As _Application
-    Public ReadOnly Type As WdWordDialog
+    Private ReadOnly type As WdWordDialog
 
     Friend Sub New(app As _Application, type As WdWordDialog)
         Me.app = app
-        Me.Type = type
+        Me.type = type
     End Sub
 
-    ''' <summary>Records the dialog as shown. No user answers it here, so it closes as with Cancel (0).</summary>
-    Public Function Show(Optional TimeOut As Object = Nothing) As Integer
-        app.Record("Dialog", Type.ToString())
-        Return 0
-    End Function
+    ''' <summary>Records the dialog as shown; no user answers it here.</summary>
+    Public Sub Show()
+        app.Record("Dialog", type.ToString())
+    End Sub
 End Class
 
 ''' <summary>Word's collections: counted from 1, and For Each reads by index, so a deletion while looping

@@ -2,8 +2,8 @@
 ' The document is held in memory: its page count, its sections with their headers and footers, its shapes
 ' and a selection that stands on a page.
 
-Public Class Document
-    Public ReadOnly Application As _Application
+Partial Public Class Document
+    Friend ReadOnly Application As _Application
     Public Name As String
     Public FullName As String
     Public AttachedTemplate As New Template
@@ -14,22 +14,22 @@ Public Class Document
     ''' <summary>Reached late-bound by the project (CObj(doc).Selection).</summary>
     Public ReadOnly Selection As Selection
 
-    Friend Sub New(app As _Application, name As String, template As String)
+    Friend Sub New(app As _Application, name As String)
         Application = app
         Me.Name = name
         FullName = name
-        AttachedTemplate.Name = template
+        AttachedTemplate.Name = "Normal.dotm"
         Selection = New Selection(Me)
         Shapes = New Shapes(Me)
         Sections.Add()
     End Sub
 
-    Public Function ComputeStatistics(Statistic As WdStatistic, Optional IncludeFootnotesAndEndnotes As Object = Nothing) As Integer
+    Public Function ComputeStatistics(Statistic As WdStatistic) As Integer
         Return PageCount
     End Function
 End Class
 
-Public Class Selection
+Partial Public Class Selection
     Private ReadOnly doc As Document
     ''' <summary>The page the selection stands on.</summary>
     Public Page As Integer = 1
@@ -39,7 +39,7 @@ Public Class Selection
     End Sub
 
     ''' <summary>GoTo(wdGoToPage, wdGoToFirst, n) moves to page n (Word's wdGoToFirst is wdGoToAbsolute).</summary>
-    Public Sub [GoTo](Optional What As Object = Nothing, Optional Which As Object = Nothing, Optional Count As Object = 1, Optional Name As Object = Nothing)
+    Public Sub [GoTo](What As Object, Which As Object, Count As Object)
         If What = WdGoToItem.wdGoToPage AndAlso Which = WdGoToDirection.wdGoToFirst Then
             Page = Math.Max(1, Math.Min(CInt(Count), doc.PageCount))
         End If
@@ -49,7 +49,7 @@ End Class
 Public Class Sections
     Inherits WordCollection(Of Section)
 
-    Public Function Add(Optional Range As Object = Nothing, Optional Start As Object = Nothing) As Section
+    Public Function Add() As Section
         Dim s As New Section
         Items.Add(s)
         Return s
@@ -86,7 +86,6 @@ Public Class HeaderFooter
 End Class
 
 Public Class Range
-    Public Text As String = ""
     Public ReadOnly Font As New Font
 End Class
 

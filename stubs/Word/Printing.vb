@@ -1,7 +1,8 @@
-' A plain stand-in for what Word does for the print engine (printoutv33, mydoc), written from the engine's calls:
-' the active printer, the print options, macros, the page setup's trays, the document protection, print jobs,
-' the print preview, exports and saving. A print job is recorded with the printer, the trays, the copies, the
-' range, the options that are on, and the document's visible stamps and hidden header or footer at that moment.
+' A plain stand-in for Word (Microsoft.Office.Interop.Word): what it does for the print engine (printoutv33, mydoc),
+' written from the engine's calls: the active printer, the print options, macros, the page setup's trays, the
+' document protection, print jobs, the print preview, exports and saving. A print job is recorded with the printer,
+' the trays, the copies, the range, the options that are on, and the document's visible stamps and hidden header or
+' footer at that moment.
 Imports System.Collections.Generic
 Imports System.Drawing.Printing
 Imports System.Runtime.InteropServices
@@ -11,7 +12,8 @@ Partial Public Class _Application
     Private _activeprinter As String = New PrinterSettings().PrinterName
     Public UserName As String = Environment.UserName
     Public UserInitials As String = ""
-    Public DisplayAlerts As WdAlertLevel = WdAlertLevel.wdAlertsAll
+    ''' <summary>Word's alert level: -1 all alerts (wdAlertsAll), 0 none; the engine sets it as a number.</summary>
+    Public DisplayAlerts As Integer = -1
     Public ReadOnly Options As New Options
     ''' <summary>The macros of the open documents and templates by name; what each does is given by the host.</summary>
     Public ReadOnly Macros As New Dictionary(Of String, Action)(StringComparer.OrdinalIgnoreCase)
@@ -96,11 +98,9 @@ Partial Public Class Document
         Application.Record("Unprotect", Name)
     End Sub
 
-    Public Sub PrintOut(Optional Background As Object = Nothing, Optional Append As Object = Nothing, Optional Range As Object = Nothing,
-                        Optional OutputFileName As Object = Nothing, Optional From As Object = Nothing, Optional [To] As Object = Nothing,
-                        Optional Item As Object = Nothing, Optional Copies As Object = Nothing, Optional Pages As Object = Nothing,
-                        Optional PageType As Object = Nothing, Optional PrintToFile As Object = Nothing, Optional Collate As Object = Nothing,
-                        Optional FileName As Object = Nothing, Optional ActivePrinterMacGX As Object = Nothing, Optional ManualDuplexPrint As Object = Nothing,
+    Public Sub PrintOut(Optional Background As Object = Nothing, Optional Range As Object = Nothing, Optional From As Object = Nothing,
+                        Optional [To] As Object = Nothing, Optional Item As Object = Nothing, Optional Copies As Object = Nothing,
+                        Optional Pages As Object = Nothing, Optional PageType As Object = Nothing, Optional Collate As Object = Nothing,
                         Optional PrintZoomColumn As Object = Nothing, Optional PrintZoomRow As Object = Nothing,
                         Optional PrintZoomPaperWidth As Object = Nothing, Optional PrintZoomPaperHeight As Object = Nothing)
         Dim stamps As New List(Of String)
@@ -137,11 +137,9 @@ Partial Public Class Document
     End Sub
 
     ''' <summary>Writes the file and makes it the document's file, as Save As does.</summary>
-    Public Sub SaveAs2(Optional FileName As Object = Nothing, Optional FileFormat As Object = Nothing, Optional LockComments As Object = Nothing,
-                       Optional Password As Object = Nothing, Optional AddToRecentFiles As Object = Nothing, Optional WritePassword As Object = Nothing,
-                       Optional ReadOnlyRecommended As Object = Nothing, Optional EmbedTrueTypeFonts As Object = Nothing,
-                       Optional SaveNativePictureFormat As Object = Nothing, Optional SaveFormsData As Object = Nothing)
-        IO.File.WriteAllText(CStr(FileName), CType(If(FileFormat, 0), WdSaveFormat).ToString() & " of " & FullName & vbLf)
+    Public Sub SaveAs2(FileName As Object, FileFormat As Object, Optional Password As Object = Nothing, Optional WritePassword As Object = Nothing,
+                       Optional ReadOnlyRecommended As Object = Nothing, Optional SaveFormsData As Object = Nothing)
+        IO.File.WriteAllText(CStr(FileName), CType(FileFormat, WdSaveFormat).ToString() & " of " & FullName & vbLf)
         FullName = CStr(FileName)
         Name = IO.Path.GetFileName(FullName)
         Application.Record("SaveAs", FullName & "; password=" & (If(Password, "").ToString() <> "") & "; writepassword=" & (If(WritePassword, "").ToString() <> ""))
@@ -167,16 +165,8 @@ Public Enum WdPaperTray
     wdPrinterDefaultBin = 0
 End Enum
 
-Public Enum WdAlertLevel
-    wdAlertsMessageBox = -2
-    wdAlertsAll = -1
-    wdAlertsNone = 0
-End Enum
-
 Public Enum WdProtectionType
     wdNoProtection = -1
-    wdAllowOnlyRevisions = 0
-    wdAllowOnlyComments = 1
     wdAllowOnlyFormFields = 2
     wdAllowOnlyReading = 3
 End Enum

@@ -12,23 +12,18 @@ Public Class Shapes
         Me.doc = doc
     End Sub
 
-    Public Function AddCanvas(Left As Single, Top As Single, Width As Single, Height As Single, Optional Anchor As Object = Nothing) As Shape
+    Public Function AddCanvas(Left As Single, Top As Single, Width As Single, Height As Single) As Shape
         Dim s = NewShape(MsoShapeType.msoCanvas, Left, Top, Width, Height)
         s.CanvasItems = New CanvasShapes
         Return s
     End Function
 
-    ''' <summary>Places the picture file; without Width and Height it takes the picture's own size in points.</summary>
+    ''' <summary>Places the picture file at the top left, in the picture's own size in points.</summary>
     Public Function AddPicture(FileName As String, Optional LinkToFile As Object = Nothing, Optional SaveWithDocument As Object = Nothing,
-                               Optional Left As Object = Nothing, Optional Top As Object = Nothing, Optional Width As Object = Nothing,
-                               Optional Height As Object = Nothing, Optional Anchor As Object = Nothing) As Shape
+                               Optional Anchor As Object = Nothing) As Shape
         Using img = Drawing.Image.FromFile(FileName)
-            If Width Is Nothing Then Width = img.Width * 72 / img.HorizontalResolution
-            If Height Is Nothing Then Height = img.Height * 72 / img.VerticalResolution
+            Return NewShape(MsoShapeType.msoPicture, 0, 0, img.Width * 72 / img.HorizontalResolution, img.Height * 72 / img.VerticalResolution)
         End Using
-        Dim s = NewShape(MsoShapeType.msoPicture, If(Left, 0), If(Top, 0), Width, Height)
-        s.FileName = FileName
-        Return s
     End Function
 
     ''' <summary>A body shape is anchored on the page where the selection stands.</summary>
@@ -53,8 +48,6 @@ Public Class Shape
     Public CanvasItems As CanvasShapes
     ''' <summary>The page a body shape is anchored on; 0 for a shape of a header or footer.</summary>
     Public Page As Integer
-    ''' <summary>The file a picture was placed from.</summary>
-    Public FileName As String
 
     Friend Sub New(parent As WordCollection(Of Shape))
         Me.parent = parent

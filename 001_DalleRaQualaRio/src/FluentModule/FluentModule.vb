@@ -113,12 +113,8 @@ Public Module FluentModule
         End Sub
 
         Public Sub New(ByVal Titel As String, ByVal Description As String, ByVal CheckedImageIndex As Integer, ByVal Key As String, ByVal ImageIndex As Integer, ByVal ImageScaling As Single, ByVal ItemType As ItemType, ByVal CheckedState As Boolean)
-            Me.New(Titel, Description, CheckedImageIndex, Key, ImageIndex, ImageScaling, ItemType, If(CheckedState, optionstate.istrue, optionstate.isfalse))
-        End Sub
-
-        Public Sub New(ByVal Titel As String, ByVal Description As String, ByVal CheckedImageIndex As Integer, ByVal Key As String, ByVal ImageIndex As Integer, ByVal ImageScaling As Single, ByVal ItemType As ItemType, ByVal CheckedState As optionstate)
             Me.New(Titel, Description, CheckedImageIndex, Key, ImageIndex, ImageScaling, ItemType)
-            OptTypeSetting.itemchecked = CheckedState
+            OptTypeSetting.itemchecked = If(CheckedState, optionstate.istrue, optionstate.isfalse)
         End Sub
 
         Public Sub New(ByVal Titel As String, ByVal Description As String, ByVal CheckedImageIndex As Integer, ByVal Key As String, ByVal ImageIndex As Integer, ByVal ImageScaling As Single, ByVal ItemType As ItemType, ByVal CheckedState As Boolean, ByVal CheckedDescription As String, ByVal UncheckedDescription As String, ByVal Hidden As Boolean)
@@ -129,7 +125,8 @@ Public Module FluentModule
         End Sub
 
         Public Sub New(ByVal Titel As String, ByVal Description As String, ByVal CheckedImageIndex As Integer, ByVal Key As String, ByVal ImageIndex As Integer, ByVal ImageScaling As Single, ByVal ItemType As ItemType, ByVal CheckedState As optionstate, ByVal CheckedDescription As String, ByVal UncheckedDescription As String, ByVal Hidden As Boolean, ByVal UndefinedImageIndex As Integer)
-            Me.New(Titel, Description, CheckedImageIndex, Key, ImageIndex, ImageScaling, ItemType, CheckedState)
+            Me.New(Titel, Description, CheckedImageIndex, Key, ImageIndex, ImageScaling, ItemType)
+            OptTypeSetting.itemchecked = CheckedState
             OptTypeSetting.CheckedDescription = CheckedDescription
             OptTypeSetting.UnCheckedDescription = UncheckedDescription
             OptTypeSetting.UndefinedImageIndex = UndefinedImageIndex

@@ -6,7 +6,6 @@ Namespace Interop
 
     Public Enum BaseDevModeType
         UserDefault = 0
-        PrinterDefault = 1
     End Enum
 
     Public Class PrintTicketConverter
@@ -17,14 +16,10 @@ Namespace Interop
         End Sub
 
         ''' <summary>
-        ''' Without a ticket the user's (UserDefault) or the printer's default ticket of the queue
-        ''' is converted.
+        ''' Without a ticket the user's ticket of the queue (UserDefault) is converted.
         ''' </summary>
         Public Function ConvertPrintTicketToDevMode(printTicket As PrintTicket, baseType As BaseDevModeType) As Byte()
-            If printTicket Is Nothing Then
-                Dim queue As PrintQueue = New LocalPrintServer().GetPrintQueue(_deviceName)
-                printTicket = If(baseType = BaseDevModeType.UserDefault, queue.UserPrintTicket, New PrintTicket())
-            End If
+            If printTicket Is Nothing Then printTicket = New LocalPrintServer().GetPrintQueue(_deviceName).UserPrintTicket
             Return printTicket.GetXmlStream().ToArray()
         End Function
 
