@@ -79,7 +79,6 @@ Public Class ExampleForm
         ' default and "Tray 1".."Tray 4" share the code 257.
         tray.SelectedTray = "257"
 
-        lst.IntegralHeight = False
         Controls.AddRange(New Control() {cbo, lst, txt, prn, tray})
         ' The first CUPS test queue has trays; otherwise the default printer is chosen.
         Dim first As String = New PrinterSettings().PrinterName

@@ -39,6 +39,17 @@ Public Class ControlsTests
     End Sub
 
     <Fact>
+    Public Sub TheMouseWheelScrollsAPopupLongerThanItShows()
+        Dim cbo = NewCombo()
+        Using frm = Host(cbo)
+            cbo.PopupListHeight = 150
+            ClickOn(cbo)
+            GetType(Control).GetMethod("OnMouseWheel", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cbo.PopupList, {New MouseEventArgs(MouseButtons.None, 0, 5, 5, -120)})
+            Assert.True(cbo.PopupList.TopIndex > 0)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CheckingACheckItemRaisesCheckboxItemStateChanged()
         Dim cbo = NewCombo()
         Using frm = Host(cbo)

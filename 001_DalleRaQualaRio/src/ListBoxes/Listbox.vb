@@ -55,9 +55,10 @@ Public Class Listbox
         Font = New Font("Tahoma", 10, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
         Name = "JR_Listbox"
         Size = New Size(177, 102)
+        IntegralHeight = False
         Dim aa As New Font("Tahoma", 8.25!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
         Dim bb As New Font("Tahoma", 10, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-        Mystyle = New FluentModule.Myliststyle(Font, aa, bb, FluentModule.Themes.Office2007Silver)
+        Style = New FluentModule.Myliststyle(Font, aa, bb, FluentModule.Themes.Office2007Silver)
         DrawMode = Windows.Forms.DrawMode.OwnerDrawFixed
         myData = New FluentModule.MyListItems("", "", 0, "", 0, 1, FluentModule.ItemType.ListboxItem, False, "", "", False)
     End Sub
@@ -115,6 +116,8 @@ Public Class Listbox
         End Get
         Set(value As FluentModule.Myliststyle)
             Mystyle = value
+            ' Rows are measured per row; the list's own scrolling still counts in ItemHeight.
+            ItemHeight = value.ListItemStyle.ItemHeight
         End Set
     End Property
 
