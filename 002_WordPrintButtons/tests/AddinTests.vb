@@ -111,13 +111,19 @@ Public Class AddinTests
 
     <Fact>
     Public Sub TimerRebuildsADisconnectedCommandBar()
-        Dim addin = Start("11.0")
-        addin.AdxCommandBar1.Disconnect()
-        Dim seen = Answering(Sub()
-                                 addin.Timer1.Interval = 50
-                                 addin.Timer1.Enabled = True
-                                 WaitFor(Function() addin.AdxCommandBar1.IsConnected)
-                             End Sub, "", "Yes", "OK")
-        Assert.Equal(2, seen.Count)
+        Dim xml As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wpbsett.xml")
+        File.WriteAllText(xml, "<wpb><general AUTO_RESTORE_OLD_TOOLBAR=""True"" /></wpb>")
+        Try
+            Dim addin = Start("11.0")
+            Assert.True(addin.Timer1.Enabled)
+            addin.AdxCommandBar1.Disconnect()
+            Dim seen = Answering(Sub()
+                                     addin.Timer1.Interval = 50
+                                     WaitFor(Function() addin.AdxCommandBar1.IsConnected)
+                                 End Sub, "", "Yes", "OK")
+            Assert.Equal(2, seen.Count)
+        Finally
+            File.Delete(xml)
+        End Try
     End Sub
 End Class
