@@ -3,7 +3,7 @@ Imports DalleRa.QualaRio.ComboBoxes
 Imports Xunit
 
 ''' <summary>
-''' The printer and tray boxes on the CUPS test queues Office_Laser and Label_Printer.
+''' The printer and tray boxes on the CUPS test queues Office_Laser and Label_Printer, and State_Queue that one test stops.
 ''' </summary>
 Public Class PrinterControlsTests
 
@@ -28,6 +28,27 @@ Public Class PrinterControlsTests
             Assert.Contains("Server:", prn.GetItemByKey("Office_Laser").Description)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub PrinterComboboxShowsTheCupsStateOfTheChosenQueue()
+        Process.Start("cupsdisable", "State_Queue").WaitForExit()
+        Dim paused As String = Description("State_Queue")
+        Assert.Contains("State: Paused", paused)
+        Assert.Contains("Port:file:///dev/null", paused)
+        Process.Start("cupsenable", "State_Queue").WaitForExit()
+        Assert.DoesNotContain("Paused", Description("State_Queue"))
+    End Sub
+
+    Private Function Description(queue As String) As String
+        Dim prn As New PrinterCombobox
+        Using frm = Host(prn)
+            Dim raised As Boolean = False
+            AddHandler prn.PrinterListNewCapabilities, Sub(c, n) raised = True
+            prn.RefreshPrinterlist(queue)
+            Assert.True(WaitFor(Function() raised))
+            Return prn.GetItemByKey(queue).Description
+        End Using
+    End Function
 
     <Fact>
     Public Sub AnUnknownPrinterIsReportedAsNotFound()

@@ -5,14 +5,21 @@ Imports System.Collections.Generic
 Imports System.Collections.ObjectModel
 Imports System.Drawing.Printing
 
-' System.Drawing.Printing names no port, driver or location of a queue: they stay empty, and of the states
-' only an unusable queue (in error, offline) is known.
+' Port (device-uri), driver (make and model), location and states of a queue are what CUPS holds for it.
 Public Class PrintPort
-    Public ReadOnly Property Name As String = ""
+    Friend Sub New(name As String)
+        Me.Name = name
+    End Sub
+
+    Public ReadOnly Property Name As String
 End Class
 
 Public Class PrintDriver
-    Public ReadOnly Property Name As String = ""
+    Friend Sub New(name As String)
+        Me.Name = name
+    End Sub
+
+    Public ReadOnly Property Name As String
 End Class
 
 Public Class LocalPrintServer
@@ -77,17 +84,35 @@ Public Class PrintQueue
         _settings.PrinterName = queueName
         FullName = queueName
         HostingPrintServer = server
-        QueuePort = New PrintPort()
-        QueueDriver = New PrintDriver()
-        IsInError = Not _settings.IsValid
-        IsOffline = Not _settings.IsValid
+        Dim o As String() = Cups.QueueOptions(queueName, "device-uri", "printer-make-and-model", "printer-location", "printer-is-shared", "printer-state", "printer-state-reasons")
+        QueuePort = New PrintPort(o(0))
+        QueueDriver = New PrintDriver(o(1))
+        Location = o(2)
+        IsShared = o(3) = "true"
+        IsProcessing = o(4) = "4"
+        IsPrinting = IsProcessing
+        IsPaused = o(4) = "5"
+        ' A reason may end in -error, -warning or -report; the flags that CUPS names no reason for stay False.
+        For Each reason As String In o(5).Split(","c)
+            IsInError = IsInError OrElse reason.EndsWith("-error")
+            Select Case reason.Split({"-error", "-warning", "-report"}, StringSplitOptions.None)(0)
+                Case "media-empty" : IsOutOfPaper = True
+                Case "media-needed" : HasPaperProblem = True
+                Case "media-jam" : IsPaperJammed = True
+                Case "input-manual-input-request" : IsManualFeedRequired = True
+                Case "toner-low", "toner-empty" : IsTonerLow = True
+                Case "door-open", "cover-open" : IsDoorOpened = True
+                Case "offline" : IsOffline = True
+                Case "paused" : IsPaused = True
+            End Select
+        Next
     End Sub
 
     Public ReadOnly Property FullName As String
     Public ReadOnly Property HostingPrintServer As LocalPrintServer
     Public ReadOnly Property QueuePort As PrintPort
     Public ReadOnly Property QueueDriver As PrintDriver
-    Public ReadOnly Property Location As String = ""
+    Public ReadOnly Property Location As String
     Public ReadOnly Property ClientPrintSchemaVersion As Integer = 1
 
     Public ReadOnly Property HasPaperProblem As Boolean

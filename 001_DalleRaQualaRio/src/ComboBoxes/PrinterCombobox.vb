@@ -496,7 +496,7 @@ phase3:
             If cmyqueuelists.sinfo <> "" Then
                 myData.Description = myData.Description & " State:" & cmyqueuelists.sinfo
             End If
-            myData.Description = sadddescription
+            myData.Description = myData.Description & sadddescription
             myData.ImageIndex = cmyqueuelists.simageindex
             PopupList.Invalidate(myData.lastmouseoverdrawn)
             Me.Refresh()
