@@ -1,5 +1,7 @@
 Imports System.IO
 Imports System.Printing
+Imports PdfSharp.Pdf
+Imports PdfSharp.Pdf.IO
 Imports Microsoft.Office.Core
 Imports DalleRa.QualaRio.FluentModule
 Imports Word = Microsoft.Office.Interop.Word
@@ -73,7 +75,8 @@ Public Class printoutv33
                     If butt.PName_Butt <> "" Then queue = jrticket.GetLokalOrnetQueue(butt.PName_Butt)
                     If queue IsNot Nothing Then
                         oldticket = queue.UserPrintTicket
-                        queue.UserPrintTicket = buildticket(butt, oldticket)
+                        queue.UserPrintTicket = buildticket(butt, queue, oldticket)
+                        queue.Commit()
                     End If
                     doprint(butt, doc.ActDoc, canedit)
             End Select
@@ -265,7 +268,7 @@ Public Class printoutv33
                 If i = 9 And butt.OReverse_Butt Then value = True
                 If value IsNot Nothing Then
                     oldoptions(i) = CallByName(optiontarget(i, doc), optionnames(i), CallType.Get)
-                    CallByName(optiontarget(i, doc), optionnames(i), CallType.Let, If(i = 19, CObj(CInt(value)), value))
+                    CallByName(optiontarget(i, doc), optionnames(i), CallType.Let, If(i = 19, CObj(CInt(Not value)), value))
                 End If
             Next
             If settrays Then
@@ -308,13 +311,13 @@ Public Class printoutv33
     End Function
 
     ''' <summary>
-    ''' The ticket for the print: the queue's own, an empty one (Tdefault: the printer's defaults) or the
+    ''' The ticket for the print: the queue's own, the queue's default one (Tdefault) or the
     ''' button's own for this printer (Tdefined), with orientation, duplex, colour and stapling of the
     ''' button where they are set.
     ''' </summary>
-    Private Function buildticket(ByVal butt As Settingsm.WPButton, ByVal oldticket As PrintTicket) As PrintTicket
+    Private Function buildticket(ByVal butt As Settingsm.WPButton, ByVal queue As PrintQueue, ByVal oldticket As PrintTicket) As PrintTicket
         Dim t As PrintTicket = oldticket.Clone
-        If butt.Ticket.UseTicket = Tickettype.Tdefault Then t = New PrintTicket
+        If butt.Ticket.UseTicket = Tickettype.Tdefault Then t = queue.DefaultPrintTicket
         If butt.Ticket.UseTicket = Tickettype.Tdefined And butt.Ticket.PrintTicket IsNot Nothing And butt.Ticket.TicketName = butt.PName_Butt Then t = butt.Ticket.PrintTicket.Clone
         If butt.OVT_PageOrientation <> PageOrientation.Unknown Then t.PageOrientation = butt.OVT_PageOrientation
         If butt.OVT_Duplexing <> Duplexing.Unknown Then t.Duplexing = butt.OVT_Duplexing
@@ -323,11 +326,11 @@ Public Class printoutv33
         Return t
     End Function
 
-    ''' <summary>The ticket after the print: an empty one (Tdefault), the button's own (Tdefined), or the one before.</summary>
+    ''' <summary>The ticket after the print: the queue's default one (Tdefault), the button's own (Tdefined), or the one before.</summary>
     Private Sub restoreticket(ByVal butt As Settingsm.WPButton, ByVal queue As PrintQueue, ByVal oldticket As PrintTicket)
         Select Case butt.Ticket.RestoreTicket
             Case Tickettype.Tdefault
-                queue.UserPrintTicket = New PrintTicket
+                queue.UserPrintTicket = queue.DefaultPrintTicket
             Case Tickettype.Tdefined
                 If butt.Ticket.RestorePrintTicket IsNot Nothing And butt.Ticket.TicketNamerest = butt.PName_Butt Then
                     queue.UserPrintTicket = butt.Ticket.RestorePrintTicket
@@ -337,6 +340,7 @@ Public Class printoutv33
             Case Else
                 queue.UserPrintTicket = oldticket
         End Select
+        queue.Commit()
     End Sub
 
     ''' <summary>
@@ -421,12 +425,22 @@ Public Class printoutv33
                 doc.ExportAsFixedFormat(file & If(pdf, ".pdf", ".xps"), If(pdf, Word.WdExportFormat.wdExportFormatPDF, Word.WdExportFormat.wdExportFormatXPS),
                                         p.OpenAfterExport, p.OptimizeFor, p.exportrange, p.FromPage, p.ToPage, p.whatitem, p.IncludeDocProps,
                                         p.xps_EingeschrBerechtbeibehalten, p.CreateBookmarks, p.DocStructureTags, p.PDF_BitmapMissingFonts, p.PDF_UseISO19005_1)
+                ' Word's export can't encrypt: the PDF is saved again with the user password.
+                If pdf And p.PDF_usepassword Then
+                    Using d As PdfDocument = PdfReader.Open(file & ".pdf", PdfDocumentOpenMode.Modify)
+                        d.SecuritySettings.UserPassword = p.PDF_password
+                        d.Save(file & ".pdf")
+                    End Using
+                End If
         End Select
-        ' The Word file types (cbo_filetype keys 1, 2, 3, 6), and the Word file of PDF or XPS and Word.
+        ' The Word file types (cbo_filetype keys 1, 2, 3, 6); PDF or XPS and Word save the document itself.
         Dim format As Word.WdSaveFormat = Word.WdSaveFormat.wdFormatXMLDocument
         Dim ext As String = ".docx"
         Select Case CInt(p.SaveAs_FileType)
             Case xwdexort.xPDF, xwdexort.xXPS_Dokument
+                Exit Sub
+            Case xwdexort.xPDFAndWordDoc, xwdexort.xXPSAndWordDoc
+                doc.Save()
                 Exit Sub
             Case 2
                 format = Word.WdSaveFormat.wdFormatXMLDocumentMacroEnabled

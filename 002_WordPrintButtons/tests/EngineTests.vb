@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Printing
 Imports Xunit
+Imports PdfSharp.Pdf.IO
 Imports WordPrintButtons
 Imports Microsoft.Office.Core
 Imports DalleRa.QualaRio.FluentModule
@@ -186,6 +187,25 @@ Public Class EngineTests
     End Sub
 
     <Fact>
+    Public Sub PrintOption19_TurnsWordsAlertsOffForThePrintOnly()
+        butt.DruckOptionen(19) = optionstate.istrue
+        engine.DoButtonAktion(1)
+        Assert.Equal("0", Field(Assert.Single(Jobs()), "alerts"))
+        Assert.Equal(-1, app.DisplayAlerts)
+    End Sub
+
+    <Fact>
+    Public Sub DefaultTicket_IsTheQueuesDefaultsDuringAndAfterThePrint()
+        butt.Ticket.UseTicket = Settingsm.Tickettype.Tdefault
+        butt.Ticket.RestoreTicket = Settingsm.Tickettype.Tdefault
+        butt.OVT_Duplexing = Duplexing.TwoSidedShortEdge
+        engine.DoButtonAktion(1)
+        Assert.Equal("Portrait TwoSidedShortEdge Monochrome", Field(Assert.Single(Jobs()), "ticket"))
+        Dim after = New LocalPrintServer().GetPrintQueue("Office_Laser").UserPrintTicket
+        Assert.Equal("Portrait OneSided Monochrome", String.Join(" ", after.PageOrientation, after.Duplexing, after.OutputColor))
+    End Sub
+
+    <Fact>
     Public Sub ButtonTicketHoldsDuringThePrint_AndTheOldOneComesBack()
         Dim queue = New LocalPrintServer().GetPrintQueue("Office_Laser")
         Dim old = queue.UserPrintTicket
@@ -229,7 +249,9 @@ Public Class EngineTests
     End Sub
 
     <Fact>
-    Public Sub CreatePDF_WritesThePdfAndTheWordFileAtTheBuiltPath()
+    Public Sub CreatePDFAndWord_SavesTheDocumentAndWritesThePdfAtTheBuiltPath()
+        Dim own As String = Path.Combine(dir, "Brief.docx")
+        doc.SaveAs2(own, Word.WdSaveFormat.wdFormatXMLDocument)
         butt.PAction = Settingsm.printaktion.CreatePDF
         With butt.pdfsettings
             .SaveAs_FileType = Settingsm.xwdexort.xPDFAndWordDoc
@@ -239,10 +261,29 @@ Public Class EngineTests
             .SaveAs_Filebuildb = CType(8, Settingsm.xwdfilenamebuild)
         End With
         engine.DoButtonAktion(1)
-        Dim name As String = Path.Combine(dir, "Document1_" & Now.Year)
-        Assert.StartsWith("wdExportFormatPDF of Document1", File.ReadAllText(name & ".pdf"))
-        Assert.True(File.Exists(name & ".docx"))
-        Assert.Equal(name & ".docx", doc.FullName)
+        Dim name As String = Path.Combine(dir, "Brief_" & Now.Year)
+        Assert.Equal(1, PdfReader.Open(name & ".pdf", PdfDocumentOpenMode.Import).PageCount)
+        Assert.False(File.Exists(name & ".docx"))
+        Assert.Equal(own, doc.FullName)
+        Assert.Contains("Save: " & own, app.Recorded)
+    End Sub
+
+    <Fact>
+    Public Sub CreatePDF_WithPassword_OpensOnlyWithThePassword()
+        doc.PageCount = 2
+        butt.PAction = Settingsm.printaktion.CreatePDF
+        With butt.pdfsettings
+            .SaveAs_FileType = Settingsm.xwdexort.xPDF
+            .SaveAs_UsePath = True
+            .SaveAs_exportpath = dir
+            .PDF_usepassword = True
+            .PDF_password = "geheim"
+        End With
+        engine.DoButtonAktion(1)
+        Dim pdf As String = Path.Combine(dir, "Document1.pdf")
+        Assert.Throws(Of PdfReaderException)(Function() PdfReader.Open(pdf, PdfDocumentOpenMode.Import))
+        Assert.Throws(Of PdfReaderException)(Function() PdfReader.Open(pdf, "other", PdfDocumentOpenMode.Import))
+        Assert.Equal(2, PdfReader.Open(pdf, "geheim", PdfDocumentOpenMode.Import).PageCount)
     End Sub
 
     <Fact>

@@ -66,10 +66,12 @@ End Class
 
 Public Class PrintQueue
     ''' <summary>
-    ''' The ticket set on a queue stays with the queue name for the life of the process.
+    ''' The ticket committed on a queue stays with the queue name for the life of the process.
     ''' </summary>
     Private Shared ReadOnly _userTickets As New Dictionary(Of String, PrintTicket)(StringComparer.OrdinalIgnoreCase)
 
+    ''' <summary>The ticket set on this PrintQueue, the queue's once committed.</summary>
+    Private _userTicket As PrintTicket
     Private ReadOnly _settings As PrinterSettings
 
     Friend Sub New(server As LocalPrintServer, queueName As String)
@@ -113,28 +115,42 @@ Public Class PrintQueue
     Public ReadOnly Property PrintingIsCancelled As Boolean
 
     ''' <summary>
-    ''' Until a ticket is set, the queue's ticket is a new one with the queue's defaults.
+    ''' Until a ticket is committed, the queue's ticket is its default one.
     ''' </summary>
     Public Property UserPrintTicket As PrintTicket
         Get
+            If _userTicket IsNot Nothing Then Return _userTicket
             SyncLock _userTickets
                 Dim t As PrintTicket = Nothing
                 If Not _userTickets.TryGetValue(FullName, t) Then
-                    t = New PrintTicket()
-                    t.PageOrientation = If(_settings.DefaultPageSettings.Landscape, PageOrientation.Landscape, PageOrientation.Portrait)
-                    t.OutputColor = If(_settings.SupportsColor, OutputColor.Color, OutputColor.Monochrome)
-                    t.Duplexing = If(_settings.CanDuplex AndAlso _settings.Duplex <> Duplex.Simplex, Duplexing.TwoSidedLongEdge, Duplexing.OneSided)
+                    t = DefaultPrintTicket
                     _userTickets(FullName) = t
                 End If
                 Return t
             End SyncLock
         End Get
         Set(value As PrintTicket)
-            SyncLock _userTickets
-                _userTickets(FullName) = value
-            End SyncLock
+            _userTicket = value
         End Set
     End Property
+
+    ''' <summary>A new ticket with the queue's defaults.</summary>
+    Public ReadOnly Property DefaultPrintTicket As PrintTicket
+        Get
+            Dim t As New PrintTicket()
+            t.PageOrientation = If(_settings.DefaultPageSettings.Landscape, PageOrientation.Landscape, PageOrientation.Portrait)
+            t.OutputColor = If(_settings.SupportsColor, OutputColor.Color, OutputColor.Monochrome)
+            t.Duplexing = If(_settings.CanDuplex AndAlso _settings.Duplex <> Duplex.Simplex, If(_settings.Duplex = Duplex.Horizontal, Duplexing.TwoSidedShortEdge, Duplexing.TwoSidedLongEdge), Duplexing.OneSided)
+            Return t
+        End Get
+    End Property
+
+    ''' <summary>Makes the ticket set on this PrintQueue the queue's.</summary>
+    Public Sub Commit()
+        SyncLock _userTickets
+            _userTickets(FullName) = UserPrintTicket
+        End SyncLock
+    End Sub
 
     ''' <summary>
     ''' The paper sizes of the queue, in 1/96 inch.

@@ -2,6 +2,7 @@
 ' The values are those Word's type library gives them.
 
 Public Enum WdWordDialog
+    wdDialogFileSaveAs = 84
     wdDialogFilePrint = 88
     wdDialogToolsCreateEnvelope = 173
     wdDialogToolsCreateLabels = 489

@@ -1,8 +1,8 @@
 ' A plain stand-in for Word (Microsoft.Office.Interop.Word): what it does for the print engine (printoutv33, mydoc),
 ' written from the engine's calls: the active printer, the print options, macros, the page setup's trays, the
 ' document protection, print jobs, the print preview, exports and saving. A print job is recorded with the printer,
-' the trays, the copies, the range, the options that are on, and the document's visible stamps and hidden header or
-' footer at that moment.
+' the trays, the copies, the range, Word's alert level, the print ticket of the printer's queue (the settings Word
+' prints with), the options that are on, and the document's visible stamps and hidden header or footer at that moment.
 Imports System.Collections.Generic
 Imports System.Drawing.Printing
 Imports System.Runtime.InteropServices
@@ -116,24 +116,45 @@ Partial Public Class Document
                 If hf.Range.Font.Hidden AndAlso Not hidden.Contains(If(hf.IsHeader, "header", "footer")) Then hidden.Add(If(hf.IsHeader, "header", "footer"))
             Next
         Next
-        Application.Record("PrintOut", String.Format("printer={0}; trays={1}/{2}; copies={3}; range={4}; from={5}; to={6}; pages={7}; item={8}; pagetype={9}; collate={10}; zoom={11}x{12} {13}x{14}; options={15}; stamps={16}; hidden={17}",
+        Dim t As System.Printing.PrintTicket = New System.Printing.LocalPrintServer().GetPrintQueue(Application.ActivePrinter).UserPrintTicket
+        Application.Record("PrintOut", String.Format("printer={0}; trays={1}/{2}; copies={3}; range={4}; from={5}; to={6}; pages={7}; item={8}; pagetype={9}; collate={10}; zoom={11}x{12} {13}x{14}; alerts={15}; ticket={16}; options={17}; stamps={18}; hidden={19}",
             Application.ActivePrinter, CInt(PageSetup.FirstPageTray), CInt(PageSetup.OtherPagesTray), If(Copies, 1), If(Range, 0), From, [To], Pages, If(Item, 0),
-            If(PageType, 0), If(Collate, True), If(PrintZoomColumn, 0), If(PrintZoomRow, 0), If(PrintZoomPaperWidth, 0), If(PrintZoomPaperHeight, 0),
-            Application.Options.ToString(), String.Join(",", stamps), String.Join(",", hidden)))
+            If(PageType, 0), If(Collate, True), If(PrintZoomColumn, 0), If(PrintZoomRow, 0), If(PrintZoomPaperWidth, 0), If(PrintZoomPaperHeight, 0), Application.DisplayAlerts,
+            String.Join(" ", t.PageOrientation, t.Duplexing, t.OutputColor, t.Stapling).Trim(), Application.Options.ToString(), String.Join(",", stamps), String.Join(",", hidden)))
     End Sub
 
     Public Sub PrintPreview()
         Application.Record("PrintPreview", Name)
     End Sub
 
-    ''' <summary>Writes the export file: a line that names the format and the document.</summary>
+    ''' <summary>Writes the export file: a PDF of a blank page for each of the document's pages (the stand-in lays out
+    ''' no text), or for XPS a line that names the format and the document.</summary>
     Public Sub ExportAsFixedFormat(OutputFileName As String, ExportFormat As WdExportFormat, Optional OpenAfterExport As Object = Nothing,
                                    Optional OptimizeFor As Object = Nothing, Optional Range As Object = Nothing, Optional From As Object = Nothing,
                                    Optional [To] As Object = Nothing, Optional Item As Object = Nothing, Optional IncludeDocProps As Object = Nothing,
                                    Optional KeepIRM As Object = Nothing, Optional CreateBookmarks As Object = Nothing, Optional DocStructureTags As Object = Nothing,
                                    Optional BitmapMissingFonts As Object = Nothing, Optional UseISO19005_1 As Object = Nothing)
-        IO.File.WriteAllText(OutputFileName, ExportFormat.ToString() & " of " & FullName & ", " & PageCount & " pages" & vbLf)
+        If ExportFormat = WdExportFormat.wdExportFormatPDF Then
+            Using pdf As New PdfSharp.Pdf.PdfDocument()
+                For p As Integer = 1 To PageCount
+                    pdf.AddPage()
+                Next
+                pdf.Save(OutputFileName)
+            End Using
+        Else
+            IO.File.WriteAllText(OutputFileName, ExportFormat.ToString() & " of " & FullName & ", " & PageCount & " pages" & vbLf)
+        End If
         Application.Record("Export", OutputFileName & "; open=" & CBool(If(OpenAfterExport, False)))
+    End Sub
+
+    ''' <summary>Writes the document's file; a document never saved has none, and Word shows its Save As dialog.</summary>
+    Public Sub Save()
+        If FullName = Name Then
+            Application.Record("Dialog", WdWordDialog.wdDialogFileSaveAs.ToString())
+        Else
+            IO.File.WriteAllText(FullName, "Saved " & FullName & vbLf)
+            Application.Record("Save", FullName)
+        End If
     End Sub
 
     ''' <summary>Writes the file and makes it the document's file, as Save As does.</summary>
