@@ -206,6 +206,19 @@ Public Class EngineTests
     End Sub
 
     <Fact>
+    Public Sub DefaultTicket_KeepsTheShortEdgeDuplexOfTheQueue()
+        Process.Start("lpoptions", "-p State_Queue -o sides=two-sided-short-edge").WaitForExit()
+        Try
+            butt.PName_Butt = "State_Queue"
+            butt.Ticket.UseTicket = Settingsm.Tickettype.Tdefault
+            engine.DoButtonAktion(1)
+            Assert.Equal("Portrait TwoSidedShortEdge Monochrome", Field(Assert.Single(Jobs()), "ticket"))
+        Finally
+            Process.Start("lpoptions", "-p State_Queue -r sides").WaitForExit()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ButtonTicketHoldsDuringThePrint_AndTheOldOneComesBack()
         Dim queue = New LocalPrintServer().GetPrintQueue("Office_Laser")
         Dim old = queue.UserPrintTicket

@@ -165,7 +165,9 @@ Public Class PrintQueue
             Dim t As New PrintTicket()
             t.PageOrientation = If(_settings.DefaultPageSettings.Landscape, PageOrientation.Landscape, PageOrientation.Portrait)
             t.OutputColor = If(_settings.SupportsColor, OutputColor.Color, OutputColor.Monochrome)
-            t.Duplexing = If(_settings.CanDuplex AndAlso _settings.Duplex <> Duplex.Simplex, If(_settings.Duplex = Duplex.Horizontal, Duplexing.TwoSidedShortEdge, Duplexing.TwoSidedLongEdge), Duplexing.OneSided)
+            ' Mono reads no duplex default from CUPS: the queue's "sides" option holds it.
+            Dim sides As String = Cups.QueueOptions(FullName, "sides")(0)
+            t.Duplexing = If(sides = "two-sided-short-edge", Duplexing.TwoSidedShortEdge, If(sides = "two-sided-long-edge", Duplexing.TwoSidedLongEdge, Duplexing.OneSided))
             Return t
         End Get
     End Property
