@@ -39,9 +39,12 @@ Public Class Documents
         Me.app = app
     End Sub
 
-    ''' <summary>A new, empty document of one page and one section, based on Normal.dotm.</summary>
+    ''' <summary>How many pages each new document has; the stand-in lays out no text, so a host sets it.</summary>
+    Public PageCount As Integer = 1
+
+    ''' <summary>A new, empty document of PageCount pages and one section, based on Normal.dotm.</summary>
     Public Function Add() As Document
-        Active = New Document(app, "Document" & (Items.Count + 1))
+        Active = New Document(app, "Document" & (Items.Count + 1)) With {.PageCount = PageCount}
         Items.Add(Active)
         Return Active
     End Function
