@@ -50,6 +50,52 @@ Public Class ControlsTests
     End Sub
 
     <Fact>
+    Public Sub TheMouseWheelScrollsAPopupWhoseRowsAreTallerThanItsListRows()
+        Dim cbo As New Combobox
+        Dim st As New Myliststyle(Themes.Blue)
+        st.ListItemStyle.ItemHeight = 23
+        cbo.Style = st
+        For i As Integer = 1 To 8
+            cbo.AddCheckItem("Task " & i, "", 1, "task" & i, 0, False, 1)
+        Next
+        Using frm = Host(cbo)
+            cbo.PopupListHeight = 214
+            ClickOn(cbo)
+            Wheel(cbo.PopupList, -120)
+            Assert.True(cbo.PopupList.TopIndex > 0)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheMouseWheelOverABoxLowerThanItsEntryEndsNothing()
+        Dim cbo = NewCombo()
+        Using frm = Host(cbo)
+            ' 40 pixels, as the boxes of the options dialog: less than the entry within the border
+            cbo.Height = 40
+            Pump()
+            Wheel(cbo, -120)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OneClickOpensThePopupAfterAnEntryOpenedAModalWindow()
+        Dim cbo = NewCombo()
+        AddHandler cbo.CheckboxItemStateChanged, Sub(c)
+                                                     Using dlg As New Form, t As New Timer With {.Interval = 100, .Enabled = True}
+                                                         AddHandler t.Tick, Sub() dlg.Close()
+                                                         dlg.ShowDialog(cbo.FindForm())
+                                                     End Using
+                                                 End Sub
+        Using frm = Host(cbo)
+            ClickOn(cbo)
+            ClickRow(cbo.PopupList, "bold")
+            Assert.False(cbo.PopupList.Visible)
+            ClickOn(cbo)
+            Assert.True(cbo.PopupList.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CheckingACheckItemRaisesCheckboxItemStateChanged()
         Dim cbo = NewCombo()
         Using frm = Host(cbo)

@@ -45,6 +45,14 @@ Friend Module UiHelper
         Throw New ArgumentException("no row " & key)
     End Sub
 
+    ''' <summary>
+    ''' A turn of the mouse wheel over the control; delta -120 is one notch down.
+    ''' </summary>
+    Friend Sub Wheel(c As Control, delta As Integer)
+        GetType(Control).GetMethod("OnMouseWheel", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.None, 0, 5, 5, delta)})
+        Pump()
+    End Sub
+
     Friend Sub Pump(Optional ms As Integer = 50)
         Dim until As Date = Date.Now.AddMilliseconds(ms)
         Do

@@ -9,7 +9,8 @@ Imports Microsoft.Win32
 ''' The settings of the add-in, saved and loaded with BinaryFormatter (serialize.vb). WorkButtons and
 ''' WorkStamps are the buttons and stamps that the add-in uses; TempButtons and TempStamps are the
 ''' copies that the settings dialog edits. Each array holds a fixed number of slots; a slot with
-''' OrderNumber 0 is unused, and SourceID names a slot for good.
+''' OrderNumber 0 is unused, and SourceID names a slot for good. A stamp also keeps its index,
+''' which the buttons name it by (OStamps_Butt).
 ''' </summary>
 <Serializable()> Friend Class Settingsm
 
@@ -519,10 +520,6 @@ Imports Microsoft.Win32
         Array.Sort(buttons, Function(a, b) OrderKey(a.OrderNumber, a.SourceID).CompareTo(OrderKey(b.OrderNumber, b.SourceID)))
     End Sub
 
-    Private Shared Sub SortStamps(ByVal stamps() As WPStamp)
-        Array.Sort(stamps, Function(a, b) OrderKey(a.OrderNumber, a.SourceID).CompareTo(OrderKey(b.OrderNumber, b.SourceID)))
-    End Sub
-
     Public Sub SortWorkButtonsByOrdernum()
         SortButtons(WorkButtons)
     End Sub
@@ -530,23 +527,17 @@ Imports Microsoft.Win32
     Public Sub SortTempButtonsByOrdernum()
         SortButtons(TempButtons)
     End Sub
-
-    Public Sub SortWorkStampsByOrdernum()
-        SortStamps(WorkStamps)
-    End Sub
-
-    Public Sub SortTempStampsByOrdernum()
-        SortStamps(TempStamps)
-    End Sub
 #End Region
 
 #Region "External buttons and stamps"
     ''' <summary>
     ''' Puts the used buttons of an external settings file into free slots of the work buttons,
     ''' marked IsExternalWP and ordered after the own buttons. External buttons bound before are
-    ''' taken out first.
+    ''' taken out first. A bound button's next button (PNextButt) follows to the SourceID of its
+    ''' bound slot; one that is not bound is dropped.
     ''' </summary>
     Public Sub BindExternalButtons(ByVal externalbuttons() As WPButton)
+        Dim ids As New Dictionary(Of Integer, Integer)
         Dim nextorder As Integer = 1
         For i As Integer = 0 To WorkButtons.Length - 1
             If WorkButtons(i).IsExternalWP Then WorkButtons(i) = New WPButton(WorkButtons(i).SourceID)
@@ -557,38 +548,51 @@ Imports Microsoft.Win32
             Dim slot As Integer = Array.FindIndex(WorkButtons, Function(x) x.OrderNumber = 0)
             If slot < 0 Then
                 mylog.AddLogData("BindExternalButtons:", "No free button left for " & ext.OCaption_Butt, True)
-                Exit Sub
+                Exit For
             End If
             Dim b As WPButton = ext.Copy
             b.SourceID = WorkButtons(slot).SourceID
+            ids(ext.SourceID) = b.SourceID
             b.IsExternalWP = True
             b.OrderNumber = nextorder
             nextorder += 1
             WorkButtons(slot) = b
         Next
+        For Each b As WPButton In WorkButtons
+            If b.IsExternalWP Then b.PNextButt = If(ids.ContainsKey(b.PNextButt), ids(b.PNextButt), 0)
+        Next
     End Sub
 
-    ''' <summary>As BindExternalButtons for the stamps; they are bound only when the XML settings allow external watermarks.</summary>
+    ''' <summary>
+    ''' As BindExternalButtons for the stamps; they are bound only when the XML settings allow
+    ''' external watermarks. The stamp lists of the bound buttons (OStamps_Butt, indexes into the
+    ''' external file's stamps) follow to the bound slots; stamps that are not bound are dropped.
+    ''' </summary>
     Public Sub BindExternalStamps(ByVal externalstamps() As WPStamp)
+        Dim slots As New Dictionary(Of String, String)
         Dim nextorder As Integer = 1
         For Each s As WPStamp In WorkStamps
             If s.IsExternalWP Then s.ResetToDefault()
             nextorder = Math.Max(nextorder, s.OrderNumber + 1)
         Next
-        If Not UserSettings.ExtButt.USE_WATERMARKS Then Exit Sub
-        For Each ext As WPStamp In externalstamps
-            If ext.OrderNumber = 0 Then Continue For
+        For i As Integer = 0 To externalstamps.Length - 1
+            Dim ext As WPStamp = externalstamps(i)
+            If ext.OrderNumber = 0 Or Not UserSettings.ExtButt.USE_WATERMARKS Then Continue For
             Dim slot As Integer = Array.FindIndex(WorkStamps, Function(s) s.OrderNumber = 0)
             If slot < 0 Then
                 mylog.AddLogData("BindExternalStamps:", "No free stamp left for " & ext.stampname, True)
-                Exit Sub
+                Exit For
             End If
+            slots(i.ToString) = slot.ToString
             Dim st As WPStamp = ext.Copy
             st.SourceID = WorkStamps(slot).SourceID
             st.IsExternalWP = True
             st.OrderNumber = nextorder
             nextorder += 1
             WorkStamps(slot) = st
+        Next
+        For Each b As WPButton In WorkButtons
+            If b.IsExternalWP Then b.OStamps_Butt = String.Concat(Split(b.OStamps_Butt, ",").Where(Function(k) slots.ContainsKey(k)).Select(Function(k) slots(k) & ","))
         Next
     End Sub
 #End Region
@@ -619,9 +623,15 @@ Imports Microsoft.Win32
         Return Array.FindIndex(TempStamps, Function(s) s.SourceID = sourceid)
     End Function
 
-    ''' <summary>Frees the temp stamp at index: it keeps its SourceID and becomes an unused default stamp.</summary>
+    ''' <summary>
+    ''' Frees the temp stamp at index: it keeps its SourceID and becomes an unused default stamp, and
+    ''' the temp buttons no longer name it, so a stamp added later in its slot is none of theirs.
+    ''' </summary>
     Public Sub TempRemoveStamps(ByVal index As Integer)
         TempStamps(index).ResetToDefault()
+        For Each b As WPButton In TempButtons
+            b.OStamps_Butt = ("," & b.OStamps_Butt).Replace("," & index & ",", ",").Substring(1)
+        Next
     End Sub
 #End Region
 

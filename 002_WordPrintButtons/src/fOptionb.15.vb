@@ -571,6 +571,8 @@ showdesigner:
 
                         serialize.mysettings.TempRemoveStamps(viewedstamp)
                         viewedstamp = -1
+                        ' The viewed button's stamp list drops the removed stamp as well.
+                        RefrListStamp()
 
                         outb1_createStamps()
                         stamplistchanged = True

@@ -503,9 +503,10 @@ Partial Friend Class fOptionb
 
     ''' <summary>
     ''' Keeps the dialog's edits: the viewed button and stamp go back into their temp copies, the
-    ''' settings page's language and toolbar style into the settings, and the temp copies become the
-    ''' work copies. They are saved where ALLOW_Save_SETTINGS allows, and the dialog password goes to
-    ''' My.Settings. DoSettings rebuilds the buttons once the dialog is closed.
+    ''' settings page's language, toolbar style and captions and the document protection into the
+    ''' settings, and the temp copies become the work copies. They are saved where
+    ''' ALLOW_Save_SETTINGS allows, and the dialog password goes to My.Settings. DoSettings rebuilds
+    ''' the buttons once the dialog is closed.
     ''' </summary>
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Try
@@ -513,6 +514,12 @@ Partial Friend Class fOptionb
             TempStampToFromViewer(False)
             mysettings.mygeneralsett.UILanguage = CInt(cbo_langsett.Selected_Key)
             mysettings.UseSmalToolbar = (cbo_toolbarart.Selected_Key = "short")
+            mysettings.StandPrintButtonBez = cbo_toolbarart.GetDescriptionByKey("standprint")
+            mysettings.Stampbuttonbez = cbo_toolbarart.GetDescriptionByKey("stamp")
+            mysettings.SettingsButtonBez = cbo_toolbarart.GetDescriptionByKey("settings")
+            mysettings.Do_Unprotect = cbo_protdoc.IsChecked("unprotext")
+            mysettings.Do_Reprotect = cbo_protdoc.IsChecked("restoresecure")
+            mysettings.Do_Unprotect_Passwords = cbo_protdoc.GetDescriptionByKey("defpasswords")
             mysettings.CreateWorkButtons(False)
             mysettings.CreateWorkStamps(False)
             If UserSettings.Userauth.ALLOW_Save_SETTINGS Then savesettings()

@@ -379,19 +379,17 @@ Partial Friend Class fOptionb
 
 
     ''' <summary>
-    ''' Stores the protection checkboxes in the settings and shows the result in the "view" entry:
-    ''' whether protection is suspended, the masked passwords and the re-protection.
+    ''' Shows the protection that the box holds in its "view" entry: whether protection is
+    ''' suspended, the masked passwords and the re-protection. OK takes them into the settings.
     ''' </summary>
     Private Sub refresh_cbo_protdoc()
         Try
-            mysettings.Do_Unprotect = cbo_protdoc.IsChecked("unprotext")
-            mysettings.Do_Reprotect = cbo_protdoc.IsChecked("restoresecure")
             ' Passwords and re-protection only matter while protection is suspended.
             Dim addinfo As String = language.Getlangtext(844)
-            If mysettings.Do_Unprotect Then
+            If cbo_protdoc.IsChecked("unprotext") Then
                 addinfo = language.Getlangtext(841)
-                If mysettings.Do_Unprotect_Passwords <> "" Then addinfo = addinfo & "; " & language.Getlangtext(842) & ": " & HidePassword(mysettings.Do_Unprotect_Passwords)
-                If mysettings.Do_Reprotect Then addinfo = addinfo & "; " & language.Getlangtext(843)
+                If cbo_protdoc.GetDescriptionByKey("defpasswords") <> "" Then addinfo = addinfo & "; " & language.Getlangtext(842) & ": " & HidePassword(cbo_protdoc.GetDescriptionByKey("defpasswords"))
+                If cbo_protdoc.IsChecked("restoresecure") Then addinfo = addinfo & "; " & language.Getlangtext(843)
             End If
             Dim existingListItems As New DalleRa.QualaRio.FluentModule.MyListItems(cbo_protdoc.GetItemByKey("view"))
             existingListItems.Description = addinfo
@@ -456,51 +454,31 @@ Partial Friend Class fOptionb
 
     ''' <summary>
     ''' The check entries ask for the captions of the standard print, stamp and settings buttons; a
-    ''' caption "OFF" hides that button (doSetButtons). The long or short toolbar is taken with OK.
+    ''' caption "OFF" hides that button (doSetButtons). The box keeps them in the entries'
+    ''' descriptions, and OK takes them with the long or short toolbar.
     ''' </summary>
     Private Sub cbo_toolbarart_CheckboxItemStateChanged(ByVal current As MyListItems) Handles cbo_toolbarart.CheckboxItemStateChanged
         Try
-            Dim caption As String
-            Select Case current.Key
-                Case "standprint"
-                    caption = mysettings.StandPrintButtonBez
-                Case "stamp"
-                    caption = mysettings.Stampbuttonbez
-                Case "settings"
-                    caption = mysettings.SettingsButtonBez
-                Case Else
-                    Exit Sub
-            End Select
-            Dim myinput As New MyInputBox(current.Titel, caption, "", False, True, True, 1, 32767, "")
+            Dim myinput As New MyInputBox(current.Titel, cbo_toolbarart.GetDescriptionByKey(current.Key), "", False, True, True, 1, 32767, "")
             myinput.ShowDialog(Me)
             If myinput.Canceled Then Exit Sub
-            caption = myinput.TextInput.Trim
-            Select Case current.Key
-                Case "standprint"
-                    mysettings.StandPrintButtonBez = caption
-                Case "stamp"
-                    mysettings.Stampbuttonbez = caption
-                Case "settings"
-                    mysettings.SettingsButtonBez = caption
-            End Select
-            cbo_toolbarart.SetDescriptionByKey(current.Key, caption)
+            cbo_toolbarart.SetDescriptionByKey(current.Key, myinput.TextInput.Trim)
         Catch ex As Exception
             mylog.AddLogData("cbo_toolbarart_CheckboxItemStateChanged:", "Error " & ex.Message, True)
         End Try
     End Sub
 
     ''' <summary>
-    ''' "defpasswords" asks for the passwords that unprotect a document; the checks are taken by
-    ''' refresh_cbo_protdoc.
+    ''' "defpasswords" asks for the passwords that unprotect a document, which the box keeps in
+    ''' that entry's description; OK takes them with the checks.
     ''' </summary>
     Private Sub cbo_protdoc_CheckboxItemStateChanged(ByVal current As MyListItems) Handles cbo_protdoc.CheckboxItemStateChanged
         Try
             If current.Key = "defpasswords" Then
-                Dim myinput As New MyInputBox(language.Getlangtext(842), mysettings.Do_Unprotect_Passwords, "", False, True, True, 0, 32767, "")
+                Dim myinput As New MyInputBox(language.Getlangtext(842), cbo_protdoc.GetDescriptionByKey("defpasswords"), "", False, True, True, 0, 32767, "")
                 myinput.ShowDialog(Me)
                 If myinput.Canceled Then Exit Sub
-                mysettings.Do_Unprotect_Passwords = myinput.TextInput.Trim
-                cbo_protdoc.SetDescriptionByKey("defpasswords", mysettings.Do_Unprotect_Passwords)
+                cbo_protdoc.SetDescriptionByKey("defpasswords", myinput.TextInput.Trim)
             End If
             refresh_cbo_protdoc()
         Catch ex As Exception

@@ -25,13 +25,11 @@ Partial Friend Class fOptionb
 				.Style = mystyl1
 			End With
 			Listayecount = 0
-			mysettings.SortTempStampsByOrdernum()
 			For tmpint As Long = 0 To mysettings.TempStamps.Length - 1
-				' The loop stops at the first entry whose OrderNumber is 0, so nothing after it is
-				' listed. The SortTempStampsByOrdernum call just above decides which entries come
-				' before that point.
+				' Stamps keep their slots, as the buttons name them by index, so unused slots
+				' (OrderNumber 0) may lie between them and are skipped.
 				If mysettings.TempStamps(CInt(tmpint)).OrderNumber = 0 Then
-					Exit For
+					Continue For
 				End If
 				If mysettings.TempStamps(CInt(tmpint)).IsExternalWP = False Then
 					' Buttons with the UniqueNumber design get image 108, all others get image 57.

@@ -324,11 +324,9 @@ Module serialize
             Registr.loadExternalButtonssettings(buttonbarpath)
             extaernsettings.SortWorkButtonsByOrdernum()
             mysettings.BindExternalButtons(extaernsettings.WorkButtons)
-            extaernsettings.SortWorkStampsByOrdernum()
             mysettings.BindExternalStamps(extaernsettings.WorkStamps)
         End If
         mysettings.SortWorkButtonsByOrdernum()
-        mysettings.SortWorkStampsByOrdernum()
     End Sub
     Public Function streamtofile(ByVal filename As String, ByVal xsettings As Settingsm, ByVal getoverloadedpath As Boolean) As Boolean
 

@@ -201,6 +201,30 @@ Public Class CoreTests
     End Sub
 
     <Fact>
+    Public Sub Loadandbindexternalbuttons_KeepsTheLinksAmongTheBoundButtonsAndStamps()
+        Dim ext As New Settingsm
+        Use(ext.WorkButtons(0), 1, "Team A")
+        Use(ext.WorkButtons(2), 2, "Team C")
+        ext.WorkButtons(0).PNextButt = ext.WorkButtons(2).SourceID
+        ext.WorkButtons(0).OStamps_Butt = "2,"
+        ext.WorkStamps(2).OrderNumber = 1
+        ext.WorkStamps(2).stampname = "Team stamp"
+        Assert.True(serialize.streamtofile(F("team.wpb"), ext, False))
+
+        Use(serialize.mysettings.WorkButtons(0), 1, "Own 1")
+        Use(serialize.mysettings.WorkButtons(1), 2, "Own 2")
+        serialize.mysettings.WorkStamps(0).OrderNumber = 1
+        serialize.UserSettings.ExtButt.PATH = F("team.wpb")
+        serialize.UserSettings.ExtButt.CURRENT_NAME = "team"
+        serialize.loadandbindexternalbuttons()
+
+        Dim w As Settingsm = serialize.mysettings
+        Dim a As Settingsm.WPButton = w.WorkButtons.First(Function(b) b.OCaption_Butt = "Team A")
+        Assert.Equal("Team C", w.WorkButtons.First(Function(b) b.SourceID = a.PNextButt).OCaption_Butt)
+        Assert.Equal("Team stamp", w.WorkStamps(CInt(Split(a.OStamps_Butt, ",")(0))).stampname)
+    End Sub
+
+    <Fact>
     Public Sub Creatstamp_DrawsTextAndFrameTurnedByTheAngle()
         Dim st As New Settingsm.WPStamp(1)
         st.stamptext = "PAID"

@@ -186,6 +186,45 @@ Public Class DialogTests
         WaitFor(Function() frm.lstListFirstPageTray2.PopupList.Items.Cast(Of MyListItems).Any(Function(x) x.Titel = "Tray 2") And
                            frm.lstListOtherPageTray3.PopupList.Items.Cast(Of MyListItems).Any(Function(x) x.Titel = "Manual Feed"))
     End Sub
+
+    <Fact>
+    Public Sub ProtectionAndCaptionsEditedInTheDialogReachTheSettingsOnlyWithOK()
+        Dim s As Settingsm = serialize.mysettings
+        s.loadavepathb = Path.Combine(dir, "my.wpb")
+        Dim edit = Sub()
+                       Open()
+                       frm.cbo_protdoc.IsChecked("unprotext") = True
+                       frm.cbo_protdoc.CBItemStatechanged(frm.cbo_protdoc.GetItemByKey("unprotext"))
+                       Answering(Sub() frm.cbo_protdoc.CBItemStatechanged(frm.cbo_protdoc.GetItemByKey("defpasswords")), "secret", "OK")
+                       Answering(Sub() frm.cbo_toolbarart.CBItemStatechanged(frm.cbo_toolbarart.GetItemByKey("stamp")), "Mark", "OK")
+                   End Sub
+        edit()
+        frm.cmdAbort.PerformClick()
+        Assert.Equal({"False", "", "Stempel"}, {s.Do_Unprotect.ToString, s.Do_Unprotect_Passwords, s.Stampbuttonbez})
+        edit()
+        frm.cmdOK.PerformClick()
+        Assert.Equal({"True", "secret", "Mark"}, {s.Do_Unprotect.ToString, s.Do_Unprotect_Passwords, s.Stampbuttonbez})
+    End Sub
+
+    <Fact>
+    Public Sub ButtonsKeepTheirStampsAcrossADeleteOKAndANewStart()
+        Dim s As Settingsm = serialize.mysettings
+        s.loadavepathb = Path.Combine(dir, "my.wpb")
+        s.WorkButtons(0).OStamps_Butt = "0,1,"
+        s.WorkButtons(1).OStamps_Butt = "2,"
+        Open()
+        ViewButton("Button 1")
+        Click(frm.OutBar1, "HeaderRect", 2)
+        ViewStamp("Stamp 1")
+        Answering(Sub() frm.cbo_aufgabenst.CBItemStatechanged(frm.cbo_aufgabenst.GetItemByKey("delbutton")), "", "Yes")
+        frm.cmdOK.PerformClick()
+        serialize.Streamfromfile_WithXMLOverwrite(s.loadavepathb, serialize.mysettings)
+        serialize.loadandbindexternalbuttons()
+        Dim w As Settingsm = serialize.mysettings
+        Dim names = Function(caption As String) String.Join(",", Split(w.WorkButtons.First(Function(b) b.OCaption_Butt = caption).OStamps_Butt, ",").Where(Function(k) k <> "").Select(Function(k) w.WorkStamps(CInt(k)).stampname))
+        Assert.Equal("Stamp 2", names("Button 1"))
+        Assert.Equal("Stamp 3", names("Button 2"))
+    End Sub
 #End Region
 
 #Region "The nine methods"
@@ -229,14 +268,13 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub RefreshCboProtdoc_StoresTheChecksAndMasksThePasswords()
+    Public Sub RefreshCboProtdoc_ShowsTheChecksAndMasksThePasswords()
         serialize.mysettings.Do_Unprotect_Passwords = "abc"
         Open()
         Assert.Equal(Getlangtext(844), ViewText(frm.cbo_protdoc))
         frm.cbo_protdoc.IsChecked("unprotext") = True
         frm.cbo_protdoc.IsChecked("restoresecure") = True
         Run("refresh_cbo_protdoc")
-        Assert.True(serialize.mysettings.Do_Unprotect And serialize.mysettings.Do_Reprotect)
         Assert.Equal(Getlangtext(841) & "; " & Getlangtext(842) & ": ***; " & Getlangtext(843), ViewText(frm.cbo_protdoc))
     End Sub
 

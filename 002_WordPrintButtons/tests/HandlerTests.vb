@@ -158,6 +158,7 @@ Public Class HandlerTests
     Public Sub ToolbarCaption_ReachesTheSettings()
         Open()
         Answering(Sub() Check(dlg.cbo_toolbarart, "standprint"), "OFF", "OK")
+        dlg.cmdOK.PerformClick()
         Assert.Equal("OFF", serialize.mysettings.StandPrintButtonBez)
     End Sub
 

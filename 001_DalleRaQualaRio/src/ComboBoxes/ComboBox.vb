@@ -111,6 +111,9 @@ Partial Public Class Combobox
     ''' Closing the popup when it loses focus keeps it from staying open over the form.
     ''' </summary>
     Private Sub PopupLostFocus(ByVal sender As Object, ByVal e As EventArgs)
+        ' Only a mouse press on this box keeps the record of the open popup, so that the box's Click
+        ' closes it. Focus taken by anything else, such as a modal window, has closed it already.
+        If MouseButtons = MouseButtons.None OrElse Not ClientRectangle.Contains(PointToClient(MousePosition)) Then lastclickactopen = False
         Me.Focus()
         Mousein = False
 
@@ -773,6 +776,13 @@ Partial Public Class Combobox
 
     End Sub
 
+
+    ''' <summary>
+    ''' The box shows one entry and has nothing to scroll. Mono's own wheel handler (ListBox.Scroll)
+    ''' sets its scroll bar below its minimum when that entry is taller than the box.
+    ''' </summary>
+    Protected Overrides Sub OnMouseWheel(e As MouseEventArgs)
+    End Sub
 
     Private Sub Combobox_MouseEnter(sender As Object, e As System.EventArgs) Handles MyBase.MouseEnter
         ' Refresh repaints the box at once in its hover look.

@@ -116,8 +116,10 @@ Public Class Listbox
         End Get
         Set(value As FluentModule.Myliststyle)
             Mystyle = value
-            ' Rows are measured per row; the list's own scrolling still counts in ItemHeight.
-            ItemHeight = value.ListItemStyle.ItemHeight
+            ' Rows are measured per row; the list's own scrolling still counts in ItemHeight. Under
+            ' Mono that must be the tallest row, else the mouse wheel sets its scroll bar below its
+            ' minimum when more rows fit by ItemHeight than the list holds.
+            ItemHeight = Math.Max(value.ListItemStyle.ItemHeight, Math.Max(value.OptionStyle.ItemHeight, value.InfoStyle.ItemHeight))
         End Set
     End Property
 
