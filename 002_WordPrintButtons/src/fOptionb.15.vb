@@ -394,11 +394,13 @@ showdesigner:
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
+        ' Without a viewed stamp, as after one is removed, there is nothing to draw; isintimer is
+        ' not set, as the closing form waits for it to be cleared.
+        If viewedstamp < 0 Then Exit Sub
+
         isintimer = True
 
         Try
-
-            If viewedstamp < 0 Then Exit Sub
 
             Dim tmpnr As String = ""
 

@@ -217,6 +217,9 @@ Public Class DialogTests
         Click(frm.OutBar1, "HeaderRect", 2)
         ViewStamp("Stamp 1")
         Answering(Sub() frm.cbo_aufgabenst.CBItemStatechanged(frm.cbo_aufgabenst.GetItemByKey("delbutton")), "", "Yes")
+        ' The stamp preview's timer runs on; closing the dialog waits while it is drawing.
+        Pump(300)
+        Assert.False(CBool(Field("isintimer")))
         frm.cmdOK.PerformClick()
         serialize.Streamfromfile_WithXMLOverwrite(s.loadavepathb, serialize.mysettings)
         serialize.loadandbindexternalbuttons()
