@@ -56,6 +56,37 @@ Public Class PrinterControlsTests
     End Sub
 
     <Fact>
+    Public Sub ATrayBoxWithoutAHandleFillsItsListOnTheUIThread()
+        Using tray As New PrinterTrayCombobox
+            Dim filledon As Threading.Thread = Nothing
+            AddHandler tray.TrayListFilled, Sub(c) filledon = Threading.Thread.CurrentThread
+            tray.PrinterName = "Office_Laser"
+            Assert.True(WaitFor(Function() filledon IsNot Nothing))
+            Assert.Same(Threading.Thread.CurrentThread, filledon)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TraysTakenIntoUseBeforeTheNextPollLoadWithoutAnErrorBox()
+        Using tray As New PrinterTrayCombobox With {.TrayNOtUsed = True}, t As New Timer With {.Interval = 50}
+            Dim boxes As New List(Of String)
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                       boxes.Add(f.Text)
+                                       f.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            tray.PrinterName = "x"
+            tray.ViewCurrentState("0")
+            tray.TrayNOtUsed = False
+            tray.PrinterName = "Office_Laser"
+            Assert.True(WaitFor(Function() Titles(tray.PopupList).Contains("Tray 1")))
+            Assert.Empty(boxes)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AMissingTrayIsShownAsNotFound()
         Dim tray As New PrinterTrayCombobox
         Using frm = Host(tray)

@@ -1,11 +1,10 @@
 Imports System.Drawing.Printing
-Imports System.Timers
 
 Namespace ComboBoxes
     <System.ComponentModel.ToolboxItem(True)>
     <System.ComponentModel.DefaultEvent("SelectedTrayChanged")>
     Public Class PrinterTrayCombobox
-        Private WithEvents mytimer As New Timers.Timer
+        Private WithEvents mytimer As New Timer
         Private ihavework As Boolean = False
         Dim _SelectedTray As String = ""
         Dim _SelectedPrinter As String = ""
@@ -152,11 +151,13 @@ Namespace ComboBoxes
             End Try
         End Sub
         ''' <summary>
-        ''' Runs on a thread-pool thread. The timer is off while a step runs, so a slow paper-source
-        ''' query can never overlap the next tick. It is turned back on even after an error, so
-        ''' polling continues every 300 ms for the life of the control.
+        ''' Runs on the UI thread, so Items and PopupList only change there, also before the control
+        ''' has a handle, and no tick comes after Dispose has stopped the timer. The timer is off
+        ''' while a step runs, so a slow paper-source query can never overlap the next tick. It is
+        ''' turned back on even after an error, so polling continues every 300 ms for the life of
+        ''' the control.
         ''' </summary>
-        Private Sub mytimer_Elapsed(ByVal sender As Object, ByVal e As Timers.ElapsedEventArgs) Handles mytimer.Elapsed
+        Private Sub mytimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mytimer.Tick
             mytimer.Enabled = False
             Try
                 ' Steps: 0 polls for a printer or tray change, 1 loads the trays of
@@ -183,7 +184,9 @@ Namespace ComboBoxes
 
         Private Sub createentrys()
             Try
-                If _TrayNOtUsed = False Then
+                ' The name the poll took decides, as TrayNOtUsed may have changed since: no queue
+                ' named "trnotused" is asked for its trays.
+                If workerprintername <> "trnotused" Then
                     'Lade die WindowsPrinterTraysBin aus
                     If mytraylists.Contains(workerprintername) = False Then
                         Dim prtdoc As New PrintDocument
@@ -242,8 +245,7 @@ Namespace ComboBoxes
 
         Public Sub ViewCurrentState(ByVal Value As String)
             Try
-                ' Me.Invoke blocks this worker thread until the UI thread has run the call. As a
-                ' result, Items and PopupList are only changed on the UI thread.
+                ' A call from another thread waits in Me.Invoke until the UI thread has run it.
                 If Me.InvokeRequired Or Me.ihavework = True Then
                     Dim d As New DelegateViewCurrentState(AddressOf ViewCurrentState)
                     Me.Invoke(d, New Object() {Value})
