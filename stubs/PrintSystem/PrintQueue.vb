@@ -80,13 +80,15 @@ Public Class PrintQueue
     ''' <summary>The ticket set on this PrintQueue, the queue's once committed.</summary>
     Private _userTicket As PrintTicket
     Private ReadOnly _settings As PrinterSettings
+    ''' <summary>The queue's default duplex, CUPS's "sides" option (Mono reads none from CUPS).</summary>
+    Private ReadOnly _sides As String
 
     Friend Sub New(server As LocalPrintServer, queueName As String)
         _settings = New PrinterSettings()
         _settings.PrinterName = queueName
         FullName = queueName
         HostingPrintServer = server
-        Dim o As String() = Cups.QueueOptions(queueName, "device-uri", "printer-make-and-model", "printer-location", "printer-is-shared", "printer-state", "printer-state-reasons")
+        Dim o As String() = Cups.QueueOptions(queueName, "device-uri", "printer-make-and-model", "printer-location", "printer-is-shared", "printer-state", "printer-state-reasons", "sides")
         QueuePort = New PrintPort(o(0))
         QueueDriver = New PrintDriver(o(1))
         Location = o(2)
@@ -94,6 +96,7 @@ Public Class PrintQueue
         IsProcessing = o(4) = "4"
         IsPrinting = IsProcessing
         IsPaused = o(4) = "5"
+        _sides = o(6)
         ' A reason may end in -error, -warning or -report; the flags that CUPS names no reason for stay False.
         For Each reason As String In o(5).Split(","c)
             IsInError = IsInError OrElse reason.EndsWith("-error")
@@ -165,9 +168,7 @@ Public Class PrintQueue
             Dim t As New PrintTicket()
             t.PageOrientation = If(_settings.DefaultPageSettings.Landscape, PageOrientation.Landscape, PageOrientation.Portrait)
             t.OutputColor = If(_settings.SupportsColor, OutputColor.Color, OutputColor.Monochrome)
-            ' Mono reads no duplex default from CUPS: the queue's "sides" option holds it.
-            Dim sides As String = Cups.QueueOptions(FullName, "sides")(0)
-            t.Duplexing = If(sides = "two-sided-short-edge", Duplexing.TwoSidedShortEdge, If(sides = "two-sided-long-edge", Duplexing.TwoSidedLongEdge, Duplexing.OneSided))
+            t.Duplexing = If(_sides = "two-sided-short-edge", Duplexing.TwoSidedShortEdge, If(_sides = "two-sided-long-edge", Duplexing.TwoSidedLongEdge, Duplexing.OneSided))
             Return t
         End Get
     End Property
