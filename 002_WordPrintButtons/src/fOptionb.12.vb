@@ -114,7 +114,8 @@ Partial Friend Class fOptionb
           serialize.mysettings.TempButtons(viewedbutt).OTrayCode_Butt = 0
         End If
 
-        serialize.mysettings.TempButtons(viewedbutt).SplittAfterPages = CInt(txtsplitDok.Value)
+        ' Read from the text the box shows: Mono's NumericUpDown can keep Value 0 when a number is typed over its 0.
+        serialize.mysettings.TempButtons(viewedbutt).SplittAfterPages = CInt(Val(txtsplitDok.Text))
 
 
         serialize.mysettings.TempButtons(viewedbutt).passwordactiv = cb_advopt.IsChecked("passwordon")

@@ -161,6 +161,22 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub SplitCountTypedIntoAnEmptySplitReachesTheSettingsWithOK()
+        Dim s As Settingsm = serialize.mysettings
+        s.loadavepathb = Path.Combine(dir, "my.wpb")
+        Open()
+        ViewButton("Button 1")
+        Click(frm.OutBar2, "HeaderRect", 2)
+        Assert.Equal(0D, frm.txtsplitDok.Value)
+        frm.txtsplitDok.Focus()
+        frm.txtsplitDok.Text = "2"
+        frm.cmdOK.Focus()
+        Pump(100)
+        frm.cmdOK.PerformClick()
+        Assert.Equal(2, s.WorkButtons.First(Function(b) b.OCaption_Butt = "Button 1").SplittAfterPages)
+    End Sub
+
+    <Fact>
     Public Sub StampEditReachesItsTempStampWithAPreview()
         Open()
         Click(frm.OutBar1, "HeaderRect", 2)
