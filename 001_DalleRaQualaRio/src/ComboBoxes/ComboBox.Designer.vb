@@ -27,6 +27,7 @@ Partial Class Combobox
         Mystyle = New FluentModule.Myliststyle(Font, newFont, newFont2, FluentModule.Themes.Office2007Silver)
         DrawMode = DrawMode.OwnerDrawFixed
         myData = New FluentModule.MyListItems("", "", 0, "", 0, 1, FluentModule.ItemType.ListboxItem)
+        Me.ResumeLayout(False)
     End Sub
 End Class
 End Namespace
