@@ -306,7 +306,7 @@ Partial Public Class Combobox
                 ' -1 and an empty popup leave the selection unchanged.
                 If Value = -1 Then Exit Property
                 If PopupList.Items.Count = 0 Then Exit Property
-                If Value <= PopupList.Items.Count Then
+                If Value < PopupList.Items.Count Then
                     myData = PopupList.Items.Item(Value)
                     ' Only plain list entries can become the shown entry; check, option and info
                     ' entries are ignored here.
