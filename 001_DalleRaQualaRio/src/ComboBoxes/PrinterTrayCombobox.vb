@@ -218,7 +218,7 @@ Namespace ComboBoxes
                         Dim myitem As New FluentModule.MyListItems("", "", 0, "empty", 0, 1, FluentModule.ItemType.ListboxItem, False, "", "", False)
                         mylist.Add(myitem)
                         ' This stores under "trnotused", the same name the poll writes into
-                        ' _SelectedPrinter and workerprintername when TrayNOtUsed is set. The
+                        ' workerprintername when TrayNOtUsed is set. The
                         ' lookup in ViewCurrentState relies on that match.
                         mytraylists.Add(mylist, "trnotused")
                     End If
@@ -323,19 +323,20 @@ Namespace ComboBoxes
                     ElseIf current = 0 Then
                         Select Case Me.workerstep
                             Case 0
+                                Dim wantedprinter As String = Me._SelectedPrinter
                                 If Me.TrayNOtUsed = True Then
-                                    ' While trays are not used, the real printer name is replaced
-                                    ' by "trnotused". _SelectedTray is cleared unless "empty" is
+                                    ' While trays are not used, "trnotused" is loaded in place of
+                                    ' the real printer name. _SelectedTray is cleared unless "empty" is
                                     ' already selected, so the hidden item is selected only once.
-                                    Me._SelectedPrinter = "trnotused"
+                                    wantedprinter = "trnotused"
                                     If Me._SelectedTray <> "empty" Then Me._SelectedTray = ""
                                 End If
                                 ' A printer change is checked before a tray request. This means a
                                 ' requested tray is only applied once the new printer's list has
                                 ' been loaded and xtraylistfilled is True again.
-                                If Me._SelectedPrinter <> workerprintername Then
+                                If wantedprinter <> workerprintername Then
                                     Me.xtraylistfilled = False
-                                    Me.workerprintername = Me._SelectedPrinter
+                                    Me.workerprintername = wantedprinter
                                     Dim iconIndex As Integer = Me.ImageList.Images.IndexOfKey(_Icon_Refresh)
                                     'Ausgabe
                                     Dim mytext As String = "gewählter Druckerschacht wird gesucht"
@@ -368,9 +369,9 @@ Namespace ComboBoxes
                                     Me.workerstep = 0
                                 End If
                             Case 1
-                                ' This is raised on the UI thread after the list for
-                                ' workerprintername has been rebuilt.
-                                RaiseEvent TrayListFilled(True)
+                                ' This is raised on the UI thread after each rebuild of the
+                                ' list; the argument tells whether the list was filled.
+                                RaiseEvent TrayListFilled(xtraylistfilled)
                                 Me.workerstep = 0
                             Case 2
                                 Me.workerstep = 0
@@ -382,6 +383,7 @@ Namespace ComboBoxes
                 End If
 
             Catch ex As Exception
+                If Not Me.InvokeRequired Then ihavework = False
             End Try
         End Sub
 
