@@ -42,6 +42,8 @@ Friend Module nivhtmehrverwnedet
 
 				Next queryObj
 			Catch err As ManagementException
+				myprinter = New Printerinfos()
+				Return 1
 			End Try
 			Try
 				' The ManagementObjectSearcher class is used to 
@@ -50,8 +52,12 @@ Friend Module nivhtmehrverwnedet
 				' are stored in a ManagementObjectCollection
 				Dim searcher As ManagementObjectSearcher = New ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_PrinterDriver")
 
-				' Each driver overwrites mydriver, so only the last one returned is kept.
+				' Only a driver whose Name starts with the printer's DriverName is kept.
+				mydriver = New Driverinfos()
 				For Each queryObj As ManagementObject In searcher.Get()
+					If Not queryObj("Name").ToString().StartsWith(myprinter.DriverName & ",", StringComparison.OrdinalIgnoreCase) Then
+						Continue For
+					End If
 
 					mydriver.ConfigFile = queryObj("ConfigFile").ToString()
 					mydriver.DataFile = queryObj("DataFile").ToString()
@@ -67,7 +73,8 @@ Friend Module nivhtmehrverwnedet
 				Next queryObj
 
 			Catch err As ManagementException
-
+				mydriver = New Driverinfos()
+				Return 1
 			End Try
 		End Function
 		Public Structure Driverinfos
