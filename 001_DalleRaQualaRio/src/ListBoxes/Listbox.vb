@@ -73,14 +73,14 @@ Public Class Listbox
     End Sub
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        If disposing AndAlso (components IsNot Nothing) Then
+        If disposing Then
             Try
                 _myImagelist.Dispose()
                 _mySysImagelist.Dispose()
                 Mystyle = Nothing
                 myData = Nothing
                 merkesonderitems = Nothing
-                components.Dispose()
+                If components IsNot Nothing Then components.Dispose()
             Catch ex As Exception
 
             End Try
@@ -246,7 +246,7 @@ Public Class Listbox
     <Browsable(False), Bindable(False), DefaultValue("")>
     Public Property Selected_Titel As String
         Get
-            If CurrentSelectedItem >= 0 Then
+            If CurrentSelectedItem >= 0 AndAlso CurrentSelectedItem < Items.Count Then
                 myData = Items(CurrentSelectedItem)
                 Return myData.Titel
             Else
@@ -501,15 +501,20 @@ Public Class Listbox
                 curstyle = FluentModule.drawstate.InfoRow
             End If
             Dim crBox = New Rectangle(e.Bounds.Left, e.Bounds.Top, e.Bounds.Width, e.Bounds.Height)
-            e.Graphics.FillRectangle(FluentModule.createBrush(Mystyle, e.Bounds, curstyle), e.Bounds)
+            Using bgbrush As Brush = FluentModule.createBrush(Mystyle, e.Bounds, curstyle)
+                e.Graphics.FillRectangle(bgbrush, e.Bounds)
+            End Using
             Dim scaling As Single = myData.ImageScaling
             ' The committed row gets a framed box behind its icon at full scaling. Other rows draw
             ' their icon at 70 percent.
             If CurrentSelectedItem = e.Index Then
                 crBox = New Rectangle(e.Bounds.Left + 3, e.Bounds.Top + 3, MS.ItemHeight - 6, MS.ItemHeight - 6)
-                e.Graphics.FillRectangle(FluentModule.createBrushSelected(crBox), crBox)
-                Dim myPen = New Pen(FluentModule.getcolor(FluentModule.coldarkness.ganzdunkel))
-                e.Graphics.DrawRectangle(myPen, crBox)
+                Using selbrush As Brush = FluentModule.createBrushSelected(crBox)
+                    e.Graphics.FillRectangle(selbrush, crBox)
+                End Using
+                Using myPen As New Pen(FluentModule.getcolor(FluentModule.coldarkness.ganzdunkel))
+                    e.Graphics.DrawRectangle(myPen, crBox)
+                End Using
             Else
                 scaling = scaling * Convert.ToSingle(0.7)
             End If
@@ -566,7 +571,7 @@ Public Class Listbox
     Private Sub WPB_LIST_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Keyboard navigation drops the hover highlight so only the selection shows. The old hover
         ' row is repainted first, while its index is still known.
-        If mouseoveritem_old >= 0 Then
+        If mouseoveritem_old >= 0 AndAlso mouseoveritem_old < Items.Count Then
             myData = Items(mouseoveritem_old)
             Me.Invalidate(myData.lastmouseoverdrawn)
         End If
@@ -577,10 +582,10 @@ Public Class Listbox
     Private Sub WPB_LIST_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         mouseoveritem = Me.IndexFromPoint(e.X, e.Y)
 
-        ' 65535 is treated as a no-row result. The hover resets to 0 and the method returns before
+        ' 65535 is treated as a no-row result. The hover resets to -1 and the method returns before
         ' mouseoveritem_old is updated.
         If mouseoveritem = &HFFFF Then
-            mouseoveritem = 0
+            mouseoveritem = -1
             Exit Sub
         End If
         If mouseoveritem <> mouseoveritem_old Then
@@ -678,7 +683,7 @@ Public Class Listbox
         Dim lzer As Integer = -1
         ' Keeps references to every non-ListboxItem row, in list order. The array is rebuilt on
         ' each call.
-        ReDim merkesonderitems(0)
+        ReDim merkesonderitems(-1)
         For x = 0 To Items.Count - 1
             Mydeb = Items(x)
             Mydebstate = Mydeb.ItemType
@@ -695,6 +700,7 @@ Public Class Listbox
     ''' are never removed.
     ''' </summary>
     Public Sub SpecialItems_Reload()
+        If merkesonderitems Is Nothing Then Exit Sub
         For x = 0 To merkesonderitems.Length - 1
             Dim Olditem As New FluentModule.MyListItems(merkesonderitems(x))
             Items.Add(Olditem)
