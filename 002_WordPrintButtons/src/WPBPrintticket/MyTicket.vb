@@ -37,8 +37,8 @@ Namespace WPBPrintticket
         Friend Sub loadticket()
             ReDim PrintTickets(maxbuttons)
             ReDim RestorePrintTickets(maxbuttons)
-            ' The Try wraps the whole loop, so one unparsable ticket leaves that slot and all
-            ' later slots Nothing.
+            ' Each ticket is parsed in its own Try, so one unparsable ticket leaves only that slot
+            ' Nothing.
             Try
                 Dim ts As MemoryStream
                 ' Slot 0 is skipped here, so it stays Nothing after loading.
@@ -56,7 +56,11 @@ Namespace WPBPrintticket
                     If ts.Length <= 0 Then
                         Continue For
                     End If
-                    PrintTickets(y) = New System.Printing.PrintTicket(ts)
+                    Try
+                        PrintTickets(y) = New System.Printing.PrintTicket(ts)
+                    Catch exa As Exception
+                        serialize.mylog.AddLogData("LoadTicket:", exa.Message, True)
+                    End Try
                 Next
             Catch ex As Exception
                 serialize.mylog.AddLogData("LoadTicket:", ex.Message, True)
