@@ -57,7 +57,7 @@ Public Class printticketb_dialog
             
             ' A queue whose full name differs from the requested name is treated as not found, and
             ' the method returns Nothing.
-            If printername = currentqueue.FullName Then
+            If currentqueue IsNot Nothing AndAlso printername = currentqueue.FullName Then
                 Dim printTicketConverter = New PrintTicketConverter(currentqueue.FullName, currentqueue.ClientPrintSchemaVersion)
                 Dim DevMode = printTicketConverter.ConvertPrintTicketToDevMode(currentqueue.UserPrintTicket, BaseDevModeType.UserDefault)
                 If UseRefticket = False Then
