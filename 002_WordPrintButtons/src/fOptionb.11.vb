@@ -127,7 +127,7 @@ Partial Class fOptionb
                 .AddListboxItem(Getlangtext(4768), "<J1>", 31, "y")
                 .AddListboxItem(Getlangtext(4769), "<J2>", 31, "yy")
                 .AddListboxItem(Getlangtext(4770), "<J3>", 31, "yyyy")
-                .AddListboxItem(Getlangtext(4771), "<J1>", 31, "yyyyy")
+                .AddListboxItem(Getlangtext(4771), "<J4>", 31, "yyyyy")
                 .AddListboxItem(Getlangtext(4772), "<M1>", 31, "M")
                 .AddListboxItem(Getlangtext(4773), "<M2>", 31, "MM")
                 .AddListboxItem(Getlangtext(4774), "<M3>", 31, "MMM")
