@@ -346,10 +346,10 @@ Partial Friend Class fOptionb
                 serialize.mysettings.TempButtons(viewedbutt).PageZoom.Name = serialize.mysettings.TempPrintCapabilites.PageMediaSizeCapability.Item(CInt(i)).PageMediaSizeName.Value.ToString
                 serialize.mysettings.TempButtons(viewedbutt).PageZoom.height = serialize.mysettings.TempPrintCapabilites.PageMediaSizeCapability.Item(CInt(i)).Height.Value
                 serialize.mysettings.TempButtons(viewedbutt).PageZoom.width = serialize.mysettings.TempPrintCapabilites.PageMediaSizeCapability.Item(CInt(i)).Width.Value
+                serialize.mysettings.TempButtons(viewedbutt).PageZoom.dozoom = True
                 Exit For
               End If
             Next
-            serialize.mysettings.TempButtons(viewedbutt).PageZoom.dozoom = True
           End If
         Catch ex As Exception
           serialize.mysettings.TempButtons(viewedbutt).PageZoom.dozoom = False
