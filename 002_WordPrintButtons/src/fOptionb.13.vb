@@ -251,9 +251,9 @@ Partial Friend Class fOptionb
                 If lstKonzeptdr.SelectedIndex = 0 Then
                     btnfirstpagestray.Visible = True
                 Else
-                    btnfirstpagestray.Visible = True
+                    btnfirstpagestray.Visible = False
                     ' For any lstKonzeptdr choice other than index 0, the feed count is treated as
-                    ' 1 whatever the box shows. Example: with index 0 and a value of 3, the
+                    ' 1 whatever the hidden box holds. Example: with index 0 and a value of 3, the
                     ' caption becomes text 134 & "-3 " & the tray info; with index 1 it becomes
                     ' text 134 & " " & the tray info.
                     anzahlvorschub = 1
