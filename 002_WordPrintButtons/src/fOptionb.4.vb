@@ -430,6 +430,7 @@ Partial Friend Class fOptionb
            t.BackColorFrom, t.BackColorTo, Drawing2D.LinearGradientMode.Horizontal)
         If Not viewedbutt < 0 Then
             If Me.pnl_anzeige.Enabled = False Then
+                linearBrush.Dispose()
                 linearBrush = New Drawing2D.LinearGradientBrush(Me.pnl_anzeige.ClientRectangle, _
                 t.GroupDownColorFrom, t.GroupDownColorTo, Drawing2D.LinearGradientMode.Horizontal)
             End If
@@ -452,6 +453,8 @@ Partial Friend Class fOptionb
         e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
         drawpoint = New Point(drawstart, lbl_adv.Location.Y + lbl_adv.Height)
         e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
+        rgpn.Dispose()
+        linearBrush.Dispose()
     End Sub
     ''' <summary>
     ''' graphik für Druckerpanel
@@ -465,6 +468,7 @@ Partial Friend Class fOptionb
            t.BackColorFrom, t.BackColorTo, Drawing2D.LinearGradientMode.Horizontal)
         If Not viewedbutt < 0 Then
             If Me.pnl_printer.Enabled = False Then
+                linearBrush.Dispose()
                 linearBrush = New Drawing2D.LinearGradientBrush(Me.pnl_printer.ClientRectangle, _
                 t.GroupDownColorFrom, t.GroupDownColorTo, Drawing2D.LinearGradientMode.Horizontal)
             End If
@@ -487,6 +491,8 @@ Partial Friend Class fOptionb
         e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
         drawpoint = New Point(drawstart, lbl_tray.Location.Y + lbl_tray.Height)
         e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
+        rgpn.Dispose()
+        linearBrush.Dispose()
 
     End Sub
     ''' <summary>
@@ -501,6 +507,7 @@ Partial Friend Class fOptionb
            t.BackColorFrom, t.BackColorTo, Drawing2D.LinearGradientMode.Horizontal)
         If Not viewedbutt < 0 Then
             If Me.pnl_dokument.Enabled = False Then
+                linearBrush.Dispose()
                 linearBrush = New Drawing2D.LinearGradientBrush(Me.pnl_dokument.ClientRectangle, _
                 t.GroupDownColorFrom, t.GroupDownColorTo, Drawing2D.LinearGradientMode.Horizontal)
 
@@ -520,6 +527,8 @@ Partial Friend Class fOptionb
         e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
         drawpoint = New Point(drawstart, lbl_propt.Location.Y + lbl_propt.Height)
         e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
+        rgpn.Dispose()
+        linearBrush.Dispose()
 
     End Sub
 
@@ -536,6 +545,7 @@ Partial Friend Class fOptionb
             ' The darker gradient here depends on the stamp, not on Enabled. It applies when the
             ' stamp is external or the user may not edit watermarks.
             If mysettings.TempStamps(viewedstamp).IsExternalWP = True Or UserSettings.Userauth.ALLOW_EDIT_WATERMARK = False Then
+                linearBrush.Dispose()
                 linearBrush = New Drawing2D.LinearGradientBrush(Me.pnl_stamps.ClientRectangle, _
                 t.GroupDownColorFrom, t.GroupDownColorTo, Drawing2D.LinearGradientMode.Horizontal)
             End If
@@ -554,6 +564,8 @@ Partial Friend Class fOptionb
         e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
         drawpoint = New Point(drawstart, lbl_stempeldesview.Location.Y + lbl_stempeldesview.Height)
         e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
+        rgpn.Dispose()
+        linearBrush.Dispose()
 
 
     End Sub
@@ -588,6 +600,8 @@ Partial Friend Class fOptionb
         e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
         drawpoint = New Point(drawstart, lbl_reginfo.Location.Y + lbl_reginfo.Height)
         e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
+        rgpn.Dispose()
+        linearBrush.Dispose()
 
     End Sub
 
@@ -613,6 +627,8 @@ Partial Friend Class fOptionb
 
         drawpoint = New Point(drawstart, lbl_errorlog.Location.Y + lbl_errorlog.Height)
         e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
+        rgpn.Dispose()
+        linearBrush.Dispose()
 
     End Sub
 
@@ -629,6 +645,7 @@ Partial Friend Class fOptionb
            t.BackColorFrom, t.BackColorTo, Drawing2D.LinearGradientMode.Horizontal)
         If Not viewedbutt < 0 Then
             If Me.pnl_pdf.Enabled = False Then
+                linearBrush.Dispose()
                 linearBrush = New Drawing2D.LinearGradientBrush(Me.pnl_pdf.ClientRectangle, _
                 t.GroupDownColorFrom, t.GroupDownColorTo, Drawing2D.LinearGradientMode.Horizontal)
             End If
@@ -654,6 +671,8 @@ Partial Friend Class fOptionb
             drawpoint = New Point(drawstart, lbl_bereich.Location.Y + lbl_bereich.Height)
             e.Graphics.DrawLine(rgpn, drawpoint.X, drawpoint.Y, drawlong, drawpoint.Y)
         End If
+        rgpn.Dispose()
+        linearBrush.Dispose()
     End Sub
 
 
