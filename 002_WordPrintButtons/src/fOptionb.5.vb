@@ -66,6 +66,7 @@ Partial Friend Class fOptionb
             process1.Start()
             ' Disposing only releases this Process object; the started program keeps running.
             process1.Dispose()
+            Return True
         Catch ex As Exception
             mylog.AddLogData("Set View:", "Error while execute file " & ex.Message & " " & FileName, True)
         End Try
