@@ -372,7 +372,7 @@ weeek:          x = xdate
                         Return ""
                     Else
 
-                        Dim xresult = xdate.ToString(f.formatshortcut)
+                        Dim xresult = xdate.ToString(If(f.formatshortcut.Length = 1, "%" & f.formatshortcut, f.formatshortcut))
                         Return xresult
                     End If
 

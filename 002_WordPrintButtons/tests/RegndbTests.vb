@@ -41,6 +41,7 @@ Public Class RegndbTests
     <InlineData("<J3><M2><T2><N_05_0>", "2024030700042")>
     <InlineData("RE-<J2>/<N_08_->", "RE-24/------42")>
     <InlineData("<I1> <T4><N_03_0> tail", "Userinitials Thursday042")>
+    <InlineData("<T1>.<M1>.<J1> <h1>h<N_03_0>", "7.3.24 10h042")>
     Public Sub RGnFormat_FormatsTheNumberWithItsTokens(format As String, expected As String)
         Dim reg As New regndb("fmt", dir, regndb.dbtype.filebasedSqlLite)
         reg.CreateFormats()
