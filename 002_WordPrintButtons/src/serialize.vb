@@ -48,9 +48,10 @@ Module serialize
         Catch ex2 As Exception
 
         End Try
+        Dim translatefilesta As System.IO.StreamReader = Nothing
         Try
 
-            Dim translatefilesta As New System.IO.StreamReader(xmlsettingsfile, System.Text.Encoding.GetEncoding("iso-8859-1"))
+            translatefilesta = New System.IO.StreamReader(xmlsettingsfile, System.Text.Encoding.GetEncoding("iso-8859-1"))
 
             Dim xmlreader As System.Xml.XmlReader = New Xml.XmlTextReader(translatefilesta) With {.XmlResolver = Nothing}
 
@@ -68,8 +69,7 @@ Module serialize
                                                 UserSettings.LOAD_WPBSETT_FROM_PATH = xmlr.Value
                                                 If UserSettings.LOAD_WPBSETT_FROM_PATH <> "" And path = "" Then
                                                     xmlreader.Close()
-                                                    LoadXML_Settings(UserSettings.LOAD_WPBSETT_FROM_PATH)
-                                                    Exit Function
+                                                    Return LoadXML_Settings(UserSettings.LOAD_WPBSETT_FROM_PATH)
                                                 End If
                                             Case "LICENSE".ToLower
                                                 UserSettings.License = xmlr.Value
@@ -226,7 +226,9 @@ Module serialize
 
                 End Try
             End If
+            Return True
         Catch ex As Exception
+            If translatefilesta IsNot Nothing Then translatefilesta.Close()
             mylog.AddLogData("User Settings:", "Error while reading xml, load default settings " & xmlsettingsfile, True)
             UserSettings = New XMLSettings(True)
         End Try
@@ -330,7 +332,7 @@ Module serialize
     End Sub
     Public Function streamtofile(ByVal filename As String, ByVal xsettings As Settingsm, ByVal getoverloadedpath As Boolean) As Boolean
 
-        Dim myfile As FileStream
+        Dim myfile As FileStream = Nothing
         Dim myBinaryFormatter As BinaryFormatter
         Dim err As Boolean = False
 
@@ -366,6 +368,7 @@ Module serialize
             myfile.Close()
             mylog.AddLogData("StreamToFile:", filename, False)
         Catch ex As Exception
+            If myfile IsNot Nothing Then myfile.Close()
             mylog.AddLogData("StreamToFile:", ex.Message, True)
             'save error
             err = True
@@ -396,6 +399,7 @@ Module serialize
     Public Function streamfromfile_without_xml_overwrite(ByRef filename As String, ByRef LoadtoSettings As Settingsm) As Boolean
 
         LoadtoSettings = New Settingsm
+        Dim loadfailed As Boolean = False
 
         Dim myBinaryFormatter As New BinaryFormatter
         Try
@@ -419,8 +423,8 @@ Module serialize
                 End If
 
             Catch ex As Exception
-
-
+                mylog.AddLogData("StreamFromFile:", ex.Message, True)
+                loadfailed = True
             End Try
 
             myfile.Close()
@@ -431,7 +435,7 @@ Module serialize
             End Try
 
             LoadtoSettings.checkversion()
-            mylog.AddLogData("StreamFromFile File load complete:", filename, False)
+            If Not loadfailed Then mylog.AddLogData("StreamFromFile File load complete:", filename, False)
         Catch ex As Exception
             mylog.AddLogData("StreamFromFile:", ex.Message, True)
         End Try
@@ -442,7 +446,7 @@ firststart:
             LoadtoSettings.CreateWorkButtons(True)
             LoadtoSettings.CreateWorkStamps(True)
             mylog.AddLogData("StreamFromFile build buttons complete:", filename, False)
-            Return True
+            Return Not loadfailed
         Catch ex As Exception
             mylog.AddLogData("StreamFromFile:", ex.Message, True)
         End Try
@@ -603,6 +607,9 @@ firststart:
             Dim assem As String = System.Reflection.Assembly.GetExecutingAssembly().FullName
 
             assemblyName = assem
+            If typeName.EndsWith("Settingsm") = False Then
+                Return Type.GetType(String.Format("{0}, {1}", typeName, assemblyName))
+            End If
             typeName = "WordPrintButtons.Settingsm"
             typeToDeserialize = Type.GetType(String.Format("{0}, {1}", typeName, assemblyName))
             Return typeToDeserialize
