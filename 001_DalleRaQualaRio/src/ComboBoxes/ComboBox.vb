@@ -459,7 +459,9 @@ Partial Public Class Combobox
                 ' Each drawing stage below has its own Try, so a failure in one still lets the
                 ' arrow, text and focus rectangle draw.
                 Dim CItemRec As New Rectangle(e.Bounds.Left, e.Bounds.Top, e.Bounds.Width, e.Bounds.Height)
-                e.Graphics.FillRectangle(FluentModule.createBrush(Mystyle, e.Bounds, myDrawstate), e.Bounds)
+                Using bgbrush As Brush = FluentModule.createBrush(Mystyle, e.Bounds, myDrawstate)
+                    e.Graphics.FillRectangle(bgbrush, e.Bounds)
+                End Using
 
                 'draw image
                 If (lastImageIndex <= myimagelist.Images.Count) And (lastImageIndex >= 0) Then

@@ -61,6 +61,7 @@ Public Class Listbox
         Style = New FluentModule.Myliststyle(Font, aa, bb, FluentModule.Themes.Office2007Silver)
         DrawMode = Windows.Forms.DrawMode.OwnerDrawFixed
         myData = New FluentModule.MyListItems("", "", 0, "", 0, 1, FluentModule.ItemType.ListboxItem, False, "", "", False)
+        Me.ResumeLayout(False)
     End Sub
 
     Public Sub New()

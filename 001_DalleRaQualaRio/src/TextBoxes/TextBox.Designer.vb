@@ -33,6 +33,7 @@ Partial Class TextBox
         Mystyle = New Myliststyle(Font, ListStyletextboxDescr, Listtheme, Themes.Office2007Silver)
         Me.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
         Me.myData = New MyListItems("", "", 0, "", 0, 1, ItemType.ListboxItem, False, "", "", False)
+        Me.ResumeLayout(False)
     End Sub
 
 End Class

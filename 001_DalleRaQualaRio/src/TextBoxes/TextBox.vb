@@ -134,7 +134,9 @@ Public Class TextBox
                 End If
                 If myData.ItemType = ItemType.InfoItem Then cstate = drawstate.InfoRow ''If we're using an infoitem, we do need to know if it's clicked or not.
                 Dim myrectf As Drawing.Rectangle = New Drawing.Rectangle(e.Bounds.Left, e.Bounds.Top, e.Bounds.Width, e.Bounds.Height)
-                e.Graphics.FillRectangle(createBrush(Mystyle, e.Bounds, cstate), e.Bounds)
+                Using bgbrush As Brush = createBrush(Mystyle, e.Bounds, cstate)
+                    e.Graphics.FillRectangle(bgbrush, e.Bounds)
+                End Using
 
                 ' This is read right after the background fill and later becomes the edit box's
                 ' back colour.
