@@ -44,7 +44,7 @@ Imports Microsoft.Win32
         xdutch = 2
     End Enum
 
-    ''' <summary>The values are the keys of the action list in the dialog (fOptionb.6.vb).</summary>
+    ''' <summary>The values are the keys of the action list in the dialog (fOptionb.DisplayPanelView.vb).</summary>
     Public Enum printaktion
         Show_Printdialog = 0
         Directprint = 1

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The add-in's log: every step and error is added with its source, and the settings dialog shows
-''' the whole log (fOptionb.3.vb). The background loader writes to it too, so adding is locked.
+''' the whole log (fOptionb.LoadAndClose.vb). The background loader writes to it too, so adding is locked.
 ''' </summary>
 Friend Class logvalues
 

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The page, pages-per-sheet and print-option values that the document page of fOptionb offers
-''' (fOptionb.10.vb). The lists keep them as integer strings in their keys; the buttons store them
+''' (fOptionb.DocumentPanelView.vb). The lists keep them as integer strings in their keys; the buttons store them
 ''' in PPages, PDraft and DruckOptionen.
 ''' </summary>
 Namespace fmenu
@@ -39,7 +39,7 @@ Namespace miscprintpages
 
     ''' <summary>
     ''' Word's print options, the keys of cbo_printoptions and the indexes of DruckOptionen as
-    ''' fOptionb.12.vb stores them: 1 to 6 drawings, background colours, properties, hidden text,
+    ''' fOptionb.ButtonTransfer.vb stores them: 1 to 6 drawings, background colours, properties, hidden text,
     ''' update fields, update links (texts 4100-4105); 7 to 16 draft, background printing, reverse
     ''' order, XML tags, field codes, tracked-change fields, duplex front, duplex back, A4/Letter
     ''' scaling, comments (4130-4139); 17 and 18 PostScript over text, form data only (4160-4161);
@@ -70,7 +70,7 @@ Namespace miscprintpages
 End Namespace
 
 ''' <summary>
-''' The two page ranges that lstpages_ListboxItemSelectedChanged tells apart (fOptionb.14.vb): the
+''' The two page ranges that lstpages_ListboxItemSelectedChanged tells apart (fOptionb.DocumentAndPdfEvents.vb): the
 ''' whole document (fmenu.pages.AllOdd, "All pages") and the pages the user gives
 ''' (fmenu.pages.All, "Print user defined area"). The values equal those keys.
 ''' </summary>

@@ -84,7 +84,7 @@ Public Class TextBox
         Get
             ' Reading Text has side effects. If the edit box is open it is closed, its text is
             ' committed, TextChanged is raised and focus returns to the list. Not so while Mono
-            ' builds CreateParams (TextBox.2.vb), which it does on every paint.
+            ' builds CreateParams (TextBox.CreateParams.vb), which it does on every paint.
             If mybox.Visible = True And Not readingcreateparams Then
                 _handlepopupbox(False)
             End If
