@@ -280,8 +280,8 @@ Partial Friend Class fOptionb
         serialize.mysettings.TempButtons(viewedbutt).pdfsettings.DocStructureTags = cbo_wasver.IsChecked("dokstr")
         ' Checkbox keys "1" and "2" select heading bookmarks and Word bookmarks. Only one kind is
         ' stored, and Word bookmarks win when both are checked.
-        Dim sal1 As Boolean = cbo_wasver.IsChecked(System.Convert.ToInt32(1).ToString)
-        Dim sal2 As Boolean = cbo_wasver.IsChecked(System.Convert.ToInt32(2).ToString)
+        Dim sal1 As Boolean = cbo_wasver.IsChecked("1")
+        Dim sal2 As Boolean = cbo_wasver.IsChecked("2")
         If sal1 = True Or sal2 = True Then
           If sal2 = True Then
             serialize.mysettings.TempButtons(viewedbutt).pdfsettings.CreateBookmarks = Settingsm.xWdExportCreateBookmarks.xwdExportCreateWordBookmarks
@@ -302,27 +302,27 @@ Partial Friend Class fOptionb
         ' Each option index i, from 1 to 19, is read from the checkbox whose key is i as a string.
         ' Index 0 of DruckOptionen is never written here.
         With cbo_printoptions
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(1) = .IsCheckedState(System.Convert.ToInt32(1).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(2) = .IsCheckedState(System.Convert.ToInt32(2).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(3) = .IsCheckedState(System.Convert.ToInt32(3).ToString)
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(1) = .IsCheckedState("1")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(2) = .IsCheckedState("2")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(3) = .IsCheckedState("3")
 
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(4) = .IsCheckedState(System.Convert.ToInt32(4).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(5) = .IsCheckedState(System.Convert.ToInt32(5).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(6) = .IsCheckedState(System.Convert.ToInt32(6).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(19) = .IsCheckedState(System.Convert.ToInt32(19).ToString)
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(4) = .IsCheckedState("4")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(5) = .IsCheckedState("5")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(6) = .IsCheckedState("6")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(19) = .IsCheckedState("19")
 
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(7) = .IsCheckedState(System.Convert.ToInt32(7).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(8) = .IsCheckedState(System.Convert.ToInt32(8).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(9) = .IsCheckedState(System.Convert.ToInt32(9).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(10) = .IsCheckedState(System.Convert.ToInt32(10).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(11) = .IsCheckedState(System.Convert.ToInt32(11).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(12) = .IsCheckedState(System.Convert.ToInt32(12).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(13) = .IsCheckedState(System.Convert.ToInt32(13).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(14) = .IsCheckedState(System.Convert.ToInt32(14).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(15) = .IsCheckedState(System.Convert.ToInt32(15).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(16) = .IsCheckedState(System.Convert.ToInt32(16).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(17) = .IsCheckedState(System.Convert.ToInt32(17).ToString)
-          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(18) = .IsCheckedState(System.Convert.ToInt32(18).ToString)
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(7) = .IsCheckedState("7")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(8) = .IsCheckedState("8")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(9) = .IsCheckedState("9")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(10) = .IsCheckedState("10")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(11) = .IsCheckedState("11")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(12) = .IsCheckedState("12")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(13) = .IsCheckedState("13")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(14) = .IsCheckedState("14")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(15) = .IsCheckedState("15")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(16) = .IsCheckedState("16")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(17) = .IsCheckedState("17")
+          serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(18) = .IsCheckedState("18")
 
         End With
 
@@ -627,10 +627,10 @@ Partial Friend Class fOptionb
 
         ' The stored bookmark value is tested against each kind with a bitwise And, so each
         ' checkbox follows its own flag.
-        cbo_wasver.IsChecked(System.Convert.ToInt32(1).ToString) = (serialize.mysettings.TempButtons(viewedbutt).pdfsettings.CreateBookmarks And
+        cbo_wasver.IsChecked("1") = (serialize.mysettings.TempButtons(viewedbutt).pdfsettings.CreateBookmarks And
                                                   Settingsm.xWdExportCreateBookmarks.xwdExportCreateHeadingBookmarks) <>
                                                  0
-        cbo_wasver.IsChecked(System.Convert.ToInt32(2).ToString) = (serialize.mysettings.TempButtons(viewedbutt).pdfsettings.CreateBookmarks And
+        cbo_wasver.IsChecked("2") = (serialize.mysettings.TempButtons(viewedbutt).pdfsettings.CreateBookmarks And
                                                   Settingsm.xWdExportCreateBookmarks.xwdExportCreateWordBookmarks) <>
                                                  0
         cbo_wasver.IsChecked("bitmapfont") = serialize.mysettings.TempButtons(viewedbutt).pdfsettings.PDF_BitmapMissingFonts
@@ -641,26 +641,26 @@ Partial Friend Class fOptionb
 
         ' This uses the same index-to-key mapping as the write branch, and index 0 is not read.
         With cbo_printoptions
-          .IsCheckedState(System.Convert.ToInt32(1).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(1)
-          .IsCheckedState(System.Convert.ToInt32(2).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(2)
-          .IsCheckedState(System.Convert.ToInt32(3).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(3)
+          .IsCheckedState("1") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(1)
+          .IsCheckedState("2") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(2)
+          .IsCheckedState("3") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(3)
 
-          .IsCheckedState(System.Convert.ToInt32(4).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(4)
-          .IsCheckedState(System.Convert.ToInt32(5).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(5)
-          .IsCheckedState(System.Convert.ToInt32(6).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(6)
-          .IsCheckedState(System.Convert.ToInt32(19).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(19)
-          .IsCheckedState(System.Convert.ToInt32(7).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(7)
-          .IsCheckedState(System.Convert.ToInt32(8).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(8)
-          .IsCheckedState(System.Convert.ToInt32(9).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(9)
-          .IsCheckedState(System.Convert.ToInt32(10).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(10)
-          .IsCheckedState(System.Convert.ToInt32(11).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(11)
-          .IsCheckedState(System.Convert.ToInt32(12).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(12)
-          .IsCheckedState(System.Convert.ToInt32(13).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(13)
-          .IsCheckedState(System.Convert.ToInt32(14).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(14)
-          .IsCheckedState(System.Convert.ToInt32(15).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(15)
-          .IsCheckedState(System.Convert.ToInt32(16).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(16)
-          .IsCheckedState(System.Convert.ToInt32(17).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(17)
-          .IsCheckedState(System.Convert.ToInt32(18).ToString) = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(18)
+          .IsCheckedState("4") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(4)
+          .IsCheckedState("5") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(5)
+          .IsCheckedState("6") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(6)
+          .IsCheckedState("19") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(19)
+          .IsCheckedState("7") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(7)
+          .IsCheckedState("8") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(8)
+          .IsCheckedState("9") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(9)
+          .IsCheckedState("10") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(10)
+          .IsCheckedState("11") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(11)
+          .IsCheckedState("12") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(12)
+          .IsCheckedState("13") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(13)
+          .IsCheckedState("14") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(14)
+          .IsCheckedState("15") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(15)
+          .IsCheckedState("16") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(16)
+          .IsCheckedState("17") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(17)
+          .IsCheckedState("18") = serialize.mysettings.TempButtons(viewedbutt).DruckOptionen(18)
         End With
 
         ' This runs last, so the access rules apply to the values just loaded.

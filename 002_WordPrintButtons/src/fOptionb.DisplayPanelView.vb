@@ -159,15 +159,15 @@ Partial Friend Class fOptionb
 				' The stored value is the position as a string, "0" to "8". Adding an action
 				' anywhere but the end, or reordering, shifts the value that each action is stored
 				' under.
-				.AddListboxItem(Getlangtext(141), Getlangtext(3070), 51, Convert.ToInt32(0).ToString, 0.7) ''save
-				.AddListboxItem(Getlangtext(142), Getlangtext(3070), 52, Convert.ToInt32(1).ToString, 0.7) ''saveas
-				.AddListboxItem(Getlangtext(143), Getlangtext(3070), 53, Convert.ToInt32(2).ToString, 0.7) ''saveextern
-				.AddListboxItem(Getlangtext(121), Getlangtext(3070), 54, Convert.ToInt32(3).ToString, 0.7) ''print
-				.AddListboxItem(Getlangtext(122), Getlangtext(3070), 55, Convert.ToInt32(4).ToString, 0.7) ''print fensterkuvert b6/c5
-				.AddListboxItem(Getlangtext(123), Getlangtext(3070), 56, Convert.ToInt32(5).ToString, 0.7) ''print-adobePDF
-				.AddListboxItem(Getlangtext(124), Getlangtext(3070), 57, Convert.ToInt32(6).ToString, 0.7) ''adds.msg
-				.AddListboxItem(Getlangtext(1050), Getlangtext(3070), 58, Convert.ToInt32(7).ToString, 0.7) ''send
-				.AddListboxItem(Getlangtext(3200), Getlangtext(3070), 41, Convert.ToInt32(8).ToString, 0.7) ''fax PDF
+				.AddListboxItem(Getlangtext(141), Getlangtext(3070), 51, "0", 0.7) ''save
+				.AddListboxItem(Getlangtext(142), Getlangtext(3070), 52, "1", 0.7) ''saveas
+				.AddListboxItem(Getlangtext(143), Getlangtext(3070), 53, "2", 0.7) ''saveextern
+				.AddListboxItem(Getlangtext(121), Getlangtext(3070), 54, "3", 0.7) ''print
+				.AddListboxItem(Getlangtext(122), Getlangtext(3070), 55, "4", 0.7) ''print fensterkuvert b6/c5
+				.AddListboxItem(Getlangtext(123), Getlangtext(3070), 56, "5", 0.7) ''print-adobePDF
+				.AddListboxItem(Getlangtext(124), Getlangtext(3070), 57, "6", 0.7) ''adds.msg
+				.AddListboxItem(Getlangtext(1050), Getlangtext(3070), 58, "7", 0.7) ''send
+				.AddListboxItem(Getlangtext(3200), Getlangtext(3070), 41, "8", 0.7) ''fax PDF
 
 			End With
 			taborder += 1

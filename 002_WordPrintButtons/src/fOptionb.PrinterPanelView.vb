@@ -167,11 +167,11 @@ Partial Friend Class fOptionb
                 .AddListboxItem("--", "", 18, "refresh", 0.8F)
                 ' The tags are decimal strings. A stored value has to be matched by tag, because
                 ' list position and value differ.
-                .AddListboxItem("", language.Getlangtext(3615) + language.Getlangtext(3616), 31, Convert.ToInt32(0).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3617), language.Getlangtext(3615) + language.Getlangtext(3618), 25, Convert.ToInt32(1).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3619), language.Getlangtext(3615) + language.Getlangtext(3620), 24, Convert.ToInt32(2).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3621), language.Getlangtext(3615) + language.Getlangtext(3622), 25, Convert.ToInt32(3).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3623), language.Getlangtext(3615) + language.Getlangtext(3624), 24, Convert.ToInt32(4).ToString, 0.8F)
+                .AddListboxItem("", language.Getlangtext(3615) + language.Getlangtext(3616), 31, "0", 0.8F)
+                .AddListboxItem(language.Getlangtext(3617), language.Getlangtext(3615) + language.Getlangtext(3618), 25, "1", 0.8F)
+                .AddListboxItem(language.Getlangtext(3619), language.Getlangtext(3615) + language.Getlangtext(3620), 24, "2", 0.8F)
+                .AddListboxItem(language.Getlangtext(3621), language.Getlangtext(3615) + language.Getlangtext(3622), 25, "3", 0.8F)
+                .AddListboxItem(language.Getlangtext(3623), language.Getlangtext(3615) + language.Getlangtext(3624), 24, "4", 0.8F)
             End With
 
             tabindex += 1
@@ -184,12 +184,12 @@ Partial Friend Class fOptionb
                 .ImageList = ImageList_jrlists
                 .ImageList_NonListboxItems = ImageList_jrlists
                 .AddListboxItem("--", "", 18, "refresh", 0.8F)
-                .AddListboxItem("", language.Getlangtext(3625) + " " + language.Getlangtext(3616), 31, Convert.ToInt32(0).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3626), language.Getlangtext(3627), 1, Convert.ToInt32(1).ToString, 0.8F)
+                .AddListboxItem("", language.Getlangtext(3625) + " " + language.Getlangtext(3616), 31, "0", 0.8F)
+                .AddListboxItem(language.Getlangtext(3626), language.Getlangtext(3627), 1, "1", 0.8F)
                 ' Value 3 is listed before value 2. A selection set by index would pick a
                 ' different option from one set by tag.
-                .AddListboxItem(language.Getlangtext(3628), language.Getlangtext(3629), 2, Convert.ToInt32(3).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3628), language.Getlangtext(3630), 3, Convert.ToInt32(2).ToString, 0.8F)
+                .AddListboxItem(language.Getlangtext(3628), language.Getlangtext(3629), 2, "3", 0.8F)
+                .AddListboxItem(language.Getlangtext(3628), language.Getlangtext(3630), 3, "2", 0.8F)
                 ' Written as a literal, but it has the same form as the converted tags.
                 .AddListboxItem(language.Getlangtext(3631), language.Getlangtext(3632), 4, "10", 0.8F)
             End With
@@ -204,11 +204,11 @@ Partial Friend Class fOptionb
                 .ImageList = ImageList_jrlists
                 .ImageList_NonListboxItems = ImageList_jrlists
                 .AddListboxItem("--", "", 18, "refresh", 0.8F)
-                .AddListboxItem("", language.Getlangtext(3633) + " " + language.Getlangtext(3616), 31, Convert.ToInt32(0).ToString, 0.8F)
+                .AddListboxItem("", language.Getlangtext(3633) + " " + language.Getlangtext(3616), 31, "0", 0.8F)
                 ' Values run 3, 2, 1 in list order.
-                .AddListboxItem(language.Getlangtext(3634), language.Getlangtext(3635), 6, Convert.ToInt32(3).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3636), language.Getlangtext(3635), 5, Convert.ToInt32(2).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3637), language.Getlangtext(3635), 65, Convert.ToInt32(1).ToString, 0.8F)
+                .AddListboxItem(language.Getlangtext(3634), language.Getlangtext(3635), 6, "3", 0.8F)
+                .AddListboxItem(language.Getlangtext(3636), language.Getlangtext(3635), 5, "2", 0.8F)
+                .AddListboxItem(language.Getlangtext(3637), language.Getlangtext(3635), 65, "1", 0.8F)
             End With
 
             tabindex += 1
@@ -221,19 +221,19 @@ Partial Friend Class fOptionb
                 .ImageList = ImageList_jrlists
                 .ImageList_NonListboxItems = ImageList_jrlists
                 .AddListboxItem("--", "", 18, "refresh", 0.8F)
-                .AddListboxItem("", language.Getlangtext(3638) + " " + language.Getlangtext(3616), 31, Convert.ToInt32(0).ToString, 0.8F)
+                .AddListboxItem("", language.Getlangtext(3638) + " " + language.Getlangtext(3616), 31, "0", 0.8F)
                 ' Across this list each value from 0 to 10 appears exactly once, but not in list
                 ' order. A new item needs a tag that is not already used.
-                .AddListboxItem(language.Getlangtext(3639), language.Getlangtext(3640), 24, Convert.ToInt32(2).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3639), language.Getlangtext(3641), 24, Convert.ToInt32(3).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3642), language.Getlangtext(3643), 24, Convert.ToInt32(7).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3642), language.Getlangtext(3644), 24, Convert.ToInt32(4).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3642), language.Getlangtext(3645), 24, Convert.ToInt32(5).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3642), language.Getlangtext(3646), 24, Convert.ToInt32(6).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3639), language.Getlangtext(3647), 24, Convert.ToInt32(8).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3639), language.Getlangtext(3648), 24, Convert.ToInt32(9).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3649), "", 24, Convert.ToInt32(10).ToString, 0.8F)
-                .AddListboxItem(language.Getlangtext(3650), language.Getlangtext(3651), 24, Convert.ToInt32(1).ToString, 0.8F)
+                .AddListboxItem(language.Getlangtext(3639), language.Getlangtext(3640), 24, "2", 0.8F)
+                .AddListboxItem(language.Getlangtext(3639), language.Getlangtext(3641), 24, "3", 0.8F)
+                .AddListboxItem(language.Getlangtext(3642), language.Getlangtext(3643), 24, "7", 0.8F)
+                .AddListboxItem(language.Getlangtext(3642), language.Getlangtext(3644), 24, "4", 0.8F)
+                .AddListboxItem(language.Getlangtext(3642), language.Getlangtext(3645), 24, "5", 0.8F)
+                .AddListboxItem(language.Getlangtext(3642), language.Getlangtext(3646), 24, "6", 0.8F)
+                .AddListboxItem(language.Getlangtext(3639), language.Getlangtext(3647), 24, "8", 0.8F)
+                .AddListboxItem(language.Getlangtext(3639), language.Getlangtext(3648), 24, "9", 0.8F)
+                .AddListboxItem(language.Getlangtext(3649), "", 24, "10", 0.8F)
+                .AddListboxItem(language.Getlangtext(3650), language.Getlangtext(3651), 24, "1", 0.8F)
             End With
 
         Catch ex As Exception
