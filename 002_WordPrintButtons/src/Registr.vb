@@ -52,7 +52,6 @@ Module Registr
 
     Public Sub pShell(ByVal sWhat As String)
         Try
-            Dim MyProcess As New Process
             ' Process.Start opens the file or URL with its associated program. Failures are shown
             ' to the user instead of being thrown.
             Process.Start(sWhat)

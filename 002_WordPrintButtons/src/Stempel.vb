@@ -315,8 +315,6 @@ Module Stempel
 	''' <param name="ausblenden"></param>
 	Public Sub loeloeFalzmarke(ByRef WordDoc As Word.Document, ByVal ausblenden As Boolean)
 		Dim myShape As Word.Shape
-		Dim mySection As Word.Section
-		Dim myheadfoot As Word.HeaderFooter
 		Dim sel As Object
 
 		Try
