@@ -395,9 +395,9 @@ Partial Friend Class fOptionb
                     Dim myprintticketdialog As New WPBPrintticketdialog.printticketb_dialog
 
                     Dim selindex As Integer = mysettings.TempButtons(viewedbutt).SourceID
-                    ' Buttons with a SourceID above 30 never open the before-print ticket dialog,
-                    ' and their stored ticket is left as it is.
-                    If selindex > 30 Then Exit Sub
+                    ' Buttons with a SourceID above cmaxbuttons (30) never open the before-print ticket
+                    ' dialog, and their stored ticket is left as it is.
+                    If selindex > cmaxbuttons Then Exit Sub
 
                     jrticket.TempTicket = Nothing
                     ' The last argument is True only when a ticket is stored and it was saved for
