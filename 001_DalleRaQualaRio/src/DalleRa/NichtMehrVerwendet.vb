@@ -1,7 +1,7 @@
 Imports DalleRa.QualaRio
 Imports System.Management
 Namespace Global.DalleRa
-Friend Module nivhtmehrverwnedet
+Friend Module NichtMehrVerwendet
 	Public Class MyWMIQuery
 		Public Shared myprinter As Printerinfos
 		Public Shared mydriver As Driverinfos
