@@ -76,7 +76,7 @@ Module Registr
     End Function
 
     Public Function savesettings() As Boolean
-        streamtofile(mysettings.loadavepathb, mysettings, False)
+        Return streamtofile(mysettings.loadavepathb, mysettings, False)
     End Function
 
     Private kapisp As String
