@@ -217,9 +217,8 @@ Namespace ComboBoxes
                         ' when trays are not used.
                         Dim myitem As New FluentModule.MyListItems("", "", 0, "empty", 0, 1, FluentModule.ItemType.ListboxItem, False, "", "", False)
                         mylist.Add(myitem)
-                        ' This stores under "trnotused", the same name the poll writes into
-                        ' workerprintername when TrayNOtUsed is set. The
-                        ' lookup in ViewCurrentState relies on that match.
+                        ' This stores under "trnotused", the same name the poll writes into workerprintername
+                        ' when TrayNOtUsed is set. The lookup in ViewCurrentState relies on that match.
                         mytraylists.Add(mylist, "trnotused")
                     End If
                 End If
@@ -325,8 +324,8 @@ Namespace ComboBoxes
                             Case 0
                                 Dim wantedprinter As String = Me._SelectedPrinter
                                 If Me.TrayNOtUsed = True Then
-                                    ' While trays are not used, "trnotused" is loaded in place of
-                                    ' the real printer name. _SelectedTray is cleared unless "empty" is
+                                    ' While trays are not used, "trnotused" is loaded in place of the
+                                    ' real printer name. _SelectedTray is cleared unless "empty" is
                                     ' already selected, so the hidden item is selected only once.
                                     wantedprinter = "trnotused"
                                     If Me._SelectedTray <> "empty" Then Me._SelectedTray = ""
