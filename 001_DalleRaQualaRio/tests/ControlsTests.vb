@@ -209,15 +209,18 @@ Public Class ControlsTests
     End Sub
 
     <Fact>
-    Public Sub AListboxIgnoresClicksOnInfoRows()
+    Public Sub AListboxIgnoresClicksOnInfoRows_AndACheckRowIsNoSelection()
         Dim lst As New ListBoxes.Listbox
         lst.AddInfoItem("Info", "", 0, "info", 1)
         lst.AddListboxItem("First", "", 0, "first")
+        lst.AddCheckItem("Checked", "", 1, "chk", 0, False, 1)
         Using frm = Host(lst)
             Dim picked As New List(Of String)
             AddHandler lst.ListboxItemSelectedChanged, Sub(c) picked.Add(c.Key)
             ClickRow(lst, "first")
             ClickRow(lst, "info")
+            ClickRow(lst, "chk")
+            Assert.True(lst.IsChecked("chk"))
             Assert.Equal({"first"}, picked)
             Assert.Equal("first", lst.Selected_Key)
         End Using

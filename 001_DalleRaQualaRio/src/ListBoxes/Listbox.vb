@@ -747,11 +747,9 @@ Public Class Listbox
                         RaiseEvent UpdateParentDescription()
                     End If
                     RaiseEvent CheckboxItemStateChanged(myData)
-                    ' In popup mode, toggling a check keeps the popup open so several boxes can be
-                    ' changed.
-                    If ParentList Then
-                        Exit Sub
-                    End If
+                    ' Toggling a check commits no selection. In popup mode the popup stays open so
+                    ' several boxes can be changed.
+                    Exit Sub
                 End If
 
                 ' All option rows in the list form one group. Every checked option is cleared
