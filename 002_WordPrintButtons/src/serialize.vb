@@ -401,7 +401,7 @@ Module serialize
         LoadtoSettings = New Settingsm
         Dim loadfailed As Boolean = False
 
-        Dim myBinaryFormatter As New BinaryFormatter
+        Dim myBinaryFormatter As New BinaryFormatter With {.Binder = New SettingsDeserializationBinder}
         Try
             If File.Exists(filename) = False Then
                 mylog.AddLogData("StreamFromFile:", "File not found " & filename & " load default settings", False)
@@ -608,11 +608,27 @@ firststart:
 
             assemblyName = assem
             If typeName.EndsWith("Settingsm") = False Then
-                Return Type.GetType(String.Format("{0}, {1}", typeName, assemblyName))
+                Return SettingsType(Type.GetType(String.Format("{0}, {1}", typeName, assemblyName)), typeName)
             End If
             typeName = "WordPrintButtons.Settingsm"
             typeToDeserialize = Type.GetType(String.Format("{0}, {1}", typeName, assemblyName))
             Return typeToDeserialize
         End Function
     End Class
+
+    ''' <summary>
+    ''' Lets a settings file make only the types that Settingsm holds: the add-in's and DalleRa's
+    ''' own, enums, and the System.Drawing values and Font. Any other type stops the load.
+    ''' </summary>
+    Public NotInheritable Class SettingsDeserializationBinder
+        Inherits SerializationBinder
+        Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
+            Return SettingsType(Type.GetType(String.Format("{0}, {1}", typeName, assemblyName)), typeName)
+        End Function
+    End Class
+
+    Private Function SettingsType(ByVal t As Type, ByVal typeName As String) As Type
+        If t IsNot Nothing AndAlso Not t.IsGenericType AndAlso (t.Assembly Is GetType(Settingsm).Assembly OrElse t.Assembly Is GetType(DalleRa.QualaRio.FluentModule).Assembly OrElse t.IsEnum OrElse (t.Namespace = "System.Drawing" AndAlso (t.IsValueType OrElse t Is GetType(Font)))) Then Return t
+        Throw New SerializationException("Settings file holds a type that settings never hold: " & typeName)
+    End Function
 End Module

@@ -158,7 +158,22 @@ Public Class CoreTests
         Assert.Equal(30.0F, loaded.WorkStamps(0).stampfont.Size)
         Assert.Equal(45, loaded.WorkStamps(0).stampangel)
         Assert.DoesNotContain("ERROR", serialize.mylog.GetAllMessageAsString)
+
+        ' a file that holds a type the settings never hold makes none of it
+        Using fs As New FileStream(F("other.wpb"), FileMode.Create)
+            Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(fs, New NotASetting)
+        End Using
+        serialize.streamfromfile_without_xml_overwrite(F("other.wpb"), loaded)
+        Assert.False(NotASetting.Made)
+        Assert.Contains("ERROR", serialize.mylog.GetAllMessageAsString)
     End Sub
+
+    <Serializable()> Private Class NotASetting
+        Friend Shared Made As Boolean
+        <Runtime.Serialization.OnDeserialized()> Private Sub Done(ByVal context As Runtime.Serialization.StreamingContext)
+            Made = True
+        End Sub
+    End Class
 
     <Fact>
     Public Sub LimitPathAndUseFilename_RedirectTheSettingsFile()
